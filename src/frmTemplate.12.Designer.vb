@@ -1,0 +1,55 @@
+Partial Class frmTemplate
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents txt仕入先From As NnsTextBox.NnsTextBox
+    Public WithEvents cbo仕入先from As System.Windows.Forms.ComboBox
+    Public WithEvents cboメーカーTo As System.Windows.Forms.ComboBox
+    Public WithEvents cbo仕入先To As System.Windows.Forms.ComboBox
+    Public WithEvents lbl日付から As System.Windows.Forms.Label
+    Public WithEvents txt日付To As NnsTextBox.NnsTextBox
+    Public WithEvents lbl日付Note As System.Windows.Forms.Label
+    Public WithEvents lbl日付NmTo As System.Windows.Forms.Label
+    Public WithEvents txt年月To As NnsTextBox.NnsTextBox
+    Public WithEvents lbl年月NmTo As System.Windows.Forms.Label
+    Public WithEvents lbl年月から As System.Windows.Forms.Label
+    Public WithEvents lbl年月NmFrom As System.Windows.Forms.Label
+    Public WithEvents lbl年月 As System.Windows.Forms.Label
+    Public WithEvents txt年月From As NnsTextBox.NnsTextBox
+    Public WithEvents lbl年月Note As System.Windows.Forms.Label
+    Public WithEvents cbo年月To As System.Windows.Forms.ComboBox
+    Public WithEvents cbo年月From As System.Windows.Forms.ComboBox
+    Public WithEvents lbl店舗Note As System.Windows.Forms.Label
+    Public WithEvents lbl部門Note As System.Windows.Forms.Label
+    Public WithEvents txt店舗Free As NnsTextBox.NnsTextBox
+    Public WithEvents txt部門Free As NnsTextBox.NnsTextBox
+    Public WithEvents txtメーカーFree As NnsTextBox.NnsTextBox
+    Public WithEvents chk1_3 As System.Windows.Forms.CheckBox
+    Public WithEvents txt仕入先Free As NnsTextBox.NnsTextBox
+    Public WithEvents txt季節Free As NnsTextBox.NnsTextBox
+    Public WithEvents gbox_rbn_2 As System.Windows.Forms.GroupBox
+    Public WithEvents rbn2_8 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_7 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_6 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_5 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_4 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_3 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_2 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn2_1 As System.Windows.Forms.RadioButton
+    Public WithEvents chk2_7 As System.Windows.Forms.CheckBox
+    Public WithEvents chk2_6 As System.Windows.Forms.CheckBox
+    Public WithEvents chk2_8 As System.Windows.Forms.CheckBox
+    Public WithEvents rbn1_8 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn1_7 As System.Windows.Forms.RadioButton
+    Public WithEvents lblメーカーNote As System.Windows.Forms.Label
+    Public WithEvents lbl年月日２Note As System.Windows.Forms.Label
+    Public WithEvents gbox_chk_1 As System.Windows.Forms.GroupBox
+    Public WithEvents chk1_2 As System.Windows.Forms.CheckBox
+    Public WithEvents chk1_1 As System.Windows.Forms.CheckBox
+    Public WithEvents chk2_1 As System.Windows.Forms.CheckBox
+    Public WithEvents gbox_rbn_3 As System.Windows.Forms.GroupBox
+    Public WithEvents gbox_rbn_1 As System.Windows.Forms.GroupBox
+    Public WithEvents rbn1_6 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn1_5 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn1_4 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn1_3 As System.Windows.Forms.RadioButton
+End Class

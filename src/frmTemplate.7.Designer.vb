@@ -1,0 +1,49 @@
+Partial Class frmTemplate
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents rbn3_8 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn3_7 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn3_6 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn3_4 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn3_2 As System.Windows.Forms.RadioButton
+    Public WithEvents Cbo商品From As System.Windows.Forms.ComboBox
+    Public WithEvents rbn3_3 As System.Windows.Forms.RadioButton
+    Public WithEvents rbn3_1 As System.Windows.Forms.RadioButton
+    Public WithEvents lbl年月日５から As System.Windows.Forms.Label
+    Public WithEvents lbl年月日５ As System.Windows.Forms.Label
+    Public WithEvents lbl年月日５NmFrom As System.Windows.Forms.Label
+    Public WithEvents lbl年月日５NmTo As System.Windows.Forms.Label
+    Public WithEvents cbo年月日５To As System.Windows.Forms.ComboBox
+    Public WithEvents rbn3_5 As System.Windows.Forms.RadioButton
+    Public WithEvents cbo年月日５From As System.Windows.Forms.ComboBox
+    Public WithEvents txt年月日５From As NnsTextBox.NnsTextBox
+    Public WithEvents txt年月日５To As NnsTextBox.NnsTextBox
+    Public WithEvents lblクラス As System.Windows.Forms.Label
+    Public WithEvents lbl年月日５Note As System.Windows.Forms.Label
+    Public WithEvents txt年月日４To As NnsTextBox.NnsTextBox
+    Public WithEvents cbo年月日４From As System.Windows.Forms.ComboBox
+    Public WithEvents txt年月日４From As NnsTextBox.NnsTextBox
+    Public WithEvents lbl年月日４NmFrom As System.Windows.Forms.Label
+    Public WithEvents cbo年月日４To As System.Windows.Forms.ComboBox
+    Public WithEvents lbl年月日４ As System.Windows.Forms.Label
+    Public WithEvents lbl年月日４から As System.Windows.Forms.Label
+    Public WithEvents lbl年月日４NmTo As System.Windows.Forms.Label
+    Public WithEvents lbl年月日４Note As System.Windows.Forms.Label
+    Public WithEvents txt年月日２To As NnsTextBox.NnsTextBox
+    Public WithEvents txt年月日２From As NnsTextBox.NnsTextBox
+    Public WithEvents txt年月日３To As NnsTextBox.NnsTextBox
+    Public WithEvents cbo年月日３From As System.Windows.Forms.ComboBox
+    Public WithEvents txt年月日３From As NnsTextBox.NnsTextBox
+    Public WithEvents lbl年月日３NmFrom As System.Windows.Forms.Label
+    Public WithEvents cbo年月日３To As System.Windows.Forms.ComboBox
+    Public WithEvents lbl年月日３ As System.Windows.Forms.Label
+    Public WithEvents lbl年月日３から As System.Windows.Forms.Label
+    Public WithEvents lbl年月日３NmTo As System.Windows.Forms.Label
+    Public WithEvents lbl年月日３Note As System.Windows.Forms.Label
+    Public WithEvents cbo年月日２From As System.Windows.Forms.ComboBox
+    Public WithEvents lbl年月日２NmFrom As System.Windows.Forms.Label
+    Public WithEvents cbo年月日２To As System.Windows.Forms.ComboBox
+    Public WithEvents lbl年月日２ As System.Windows.Forms.Label
+    Public WithEvents lbl年月日２から As System.Windows.Forms.Label
+    Public WithEvents lbl年月日２NmTo As System.Windows.Forms.Label
+End Class
