@@ -106,7 +106,8 @@ Namespace NnsTextBox
 
         Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
             If Me.Text = "" Then Me.Text = NnsDefault
-            If NnsExitCheck AndAlso Not NnsCheck() Then
+            '隠れた項目は入力できないので調べない（Mono は閉じる時に全項目を検証する）
+            If NnsExitCheck AndAlso Me.Visible AndAlso Not NnsCheck() Then
                 MessageBox.Show(NnsMsg, "入力エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 e.Cancel = True
                 Me.SelectAll()

@@ -13,8 +13,6 @@ Namespace cntFkeyPanel
 
         ''' <summary>キー n（1～13）が使えるとき True。表示のたびにボタンへ反映する。</summary>
         Public mcntFPintF_FUNC(20) As Boolean
-        ''' <summary>キー n のボタン名（"F12" の下に出す）。空なら "Fn" だけ。</summary>
-        Public mcntFPstrF_Name(C_KEY_MAX) As String
         Public mcntFPstrMsg As String = ""
         ''' <summary>(0) 最大値、(1) 現在値。</summary>
         Public mcntFPintPbar(1) As Integer
@@ -70,7 +68,7 @@ Namespace cntFkeyPanel
 
         Private Sub subKey_Disp()
             For i As Integer = 1 To C_KEY_MAX
-                mbtnKey(i).Text = "F" & i & vbCrLf & mcntFPstrF_Name(i)
+                mbtnKey(i).Text = "F" & i
                 mbtnKey(i).Enabled = mcntFPintF_FUNC(i)
             Next
         End Sub

@@ -183,15 +183,19 @@ Public Class frmMT0204
         ' Without a sorter, rows stay in the order they are added, which matches the query order.
         mFrmプリント範囲.ListView1.ListViewItemSorter = Nothing
 
-        ' ＦＡＸデータ送信
-        While (gintRow < gdtbTable.Rows.Count - 1)
+        ' ＦＡＸデータ送信（SendFax の帳票が仕入先１社分の行を進める）
+        While (gintRow < gdtbTable.Rows.Count)
+            Dim intFirst As Integer = gintRow
 
             intRet = SendFax(strFilePath)       ' FAXデータ作成
 
-            ' The order is marked sent only when conversion and hand-off both returned 0, so a
-            ' failed order keeps SENDDATE 0 and is listed again on the next run.
+            ' The orders are marked sent only when conversion and hand-off both returned 0, so a
+            ' failed fax keeps SENDDATE 0 and is listed again on the next run. Every row of the
+            ' fax is updated, so each of its slips is marked.
             If intRet = 0 Then
-                intRet = UpDateFaxFied(gdtbTable.Rows(gintRow - 1))     ' DB更新
+                For intIdx As Integer = intFirst To gintRow - 1
+                    intRet = UpDateFaxFied(gdtbTable.Rows(intIdx))     ' DB更新
+                Next
             End If
 
             ' AddListView shows success only for values above zero. After the update intRet holds

@@ -97,7 +97,7 @@ Partial Public Class frmTemplate
     Private Sub frmTemplate_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If Keys.F1 <= e.KeyCode AndAlso e.KeyCode <= Keys.F12 Then
             e.Handled = True
-            If Fkey(e.KeyCode - Keys.F1 + 1) Then Call CntFP_cntFkey_Down(e.KeyCode - Keys.F1 + 1)
+            CntFP.cntsubFP_KeyDown(e.KeyCode - Keys.F1 + 1)
         End If
     End Sub
 

@@ -77,7 +77,7 @@ Module modMT0204
 
     Public Sub Main()
         Application.EnableVisualStyles()
-        Application.Run(New frmMT0204)
+        Call New frmMT0204().ShowDialog()
     End Sub
 
 End Module

@@ -1,0 +1,81 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs MT0204 as the program joins it: frmMT0204 made with a started clsCommDB (as a menu program
+''' does), its search screen shown modally, and the test's body run on the screen once it is shown.
+''' A failure in the body is thrown again after the program has ended.
+''' </summary>
+Public Class ProgramRun
+
+    Public Shared Sub Run(ByVal strDir As String, ByVal body As Action(Of MT0204.frmTemplate))
+        Dim exFail As Exception = Nothing
+        Dim frm As New MT0204.frmMT0204(TestDb.Start(strDir))
+        AddHandler frm.Load, Sub()
+                                 AddHandler MT0204.modMT0204.gFrmプリント範囲.Shown,
+                                     Sub(sender, e)
+                                         Dim frmT As MT0204.frmTemplate = sender
+                                         Try
+                                             body(frmT)
+                                         Catch ex As Exception
+                                             exFail = ex
+                                         End Try
+                                         If Not frmT.IsDisposed Then frmT.Close()
+                                     End Sub
+                             End Sub
+        frm.ShowDialog()
+        ' Mono's finalizer of an undisposed dialog fails once its owner is disposed: dispose owned first.
+        For Each frmOpened As Form In mlstOpened
+            frmOpened.Dispose()
+        Next
+        mlstOpened.Clear()
+        MT0204.modMT0204.gFrmプリント範囲.Dispose()
+        frm.Dispose()
+        If exFail IsNot Nothing Then Throw New Exception("in the program: " & exFail.Message, exFail)
+    End Sub
+
+    Private Shared mlstOpened As New List(Of Form)
+
+    ''' <summary>Once a form with this title or type name is open, hands it to act (a timer on the screen's thread).</summary>
+    Public Shared Sub OnOpen(ByVal strName As String, ByVal act As Action(Of Form))
+        Dim tmr As New Timer With {.Interval = 200}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms
+                                     If frm.Text = strName OrElse frm.GetType.Name = strName Then
+                                         tmr.Stop()
+                                         mlstOpened.Add(frm)
+                                         act(frm)
+                                         Exit Sub
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>Raises a control's own input event (OnKeyDown, OnDoubleClick, …) as typing or the mouse would.</summary>
+    Public Shared Sub Raise(ByVal ctl As Control, ByVal strOn As String, ByVal e As EventArgs)
+        ctl.GetType.GetMethod(strOn, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic,
+                              Nothing, New Type() {e.GetType}, Nothing).Invoke(ctl, New Object() {e})
+    End Sub
+
+    ''' <summary>Chooses the row of the lookup dialog whose code is lngCD.</summary>
+    Public Shared Sub Choose(ByVal frm As Form, ByVal lngCD As Long)
+        For Each lvw As ListView In frm.Controls.OfType(Of ListView)()
+            For Each item As ListViewItem In lvw.Items
+                item.Selected = (item.Text = lngCD.ToString)
+            Next
+        Next
+        CType(frm, frmMASTER_GET.mfrmMASTER_GET).AcceptButton.PerformClick()
+    End Sub
+End Class
+
+''' <summary>A program folder's database with company 1, two stores, two suppliers and two staff.</summary>
+Public Class Shop
+    Public Shared Function Create() As String
+        Dim strDir As String = TestDb.Create()
+        TestDb.Exec(strDir, "INSERT INTO SYSTM (KAISYA, NM, ADDR1, ADDR2, TEL, FAX, HADENGYO) VALUES (1, 'テスト商事', '東京都千代田区', '本社ビル', '03-1111-1111', '03-1111-2222', 9);" &
+                    "INSERT INTO TENPO (KAISYA, CD, NM, ADDR1, ADDR2, TEL, FAX) VALUES (1, 1, '本店', '新宿区1-1', '本店ビル', '03-2222-1111', '03-2222-2222'), (1, 2, '駅前店', '', '', '', '');" &
+                    "INSERT INTO SIIRE (KAISYA, CD, NM, FAX) VALUES (1, 100, '山田商事', '03-5555-0100'), (1, 200, '鈴木物産', '03-5555-0200');" &
+                    "INSERT INTO TANTO (KAISYA, CD, NM) VALUES (1, 1, '佐藤'), (1, 2, '田中');")
+        Return strDir
+    End Function
+End Class

@@ -1,0 +1,136 @@
+''' <summary>Jobs 1–4, 9 and 10: the start, the search ranges, the lookups, the calendar, F1 and F13.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub Start_shows_the_screen_of_the_definition_with_its_header_and_keys()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            Assert.Equal("MT0204 ＦＡＸ発注送信", frm.Text)
+            Assert.Equal(New String() {"ＦＡＸ発注送信", "ＦＡＸ発注", "Ver 1.00", "本部", "1", "佐藤"},
+                         New String() {frm.CntHP.mcntHP_NAME(0), frm.CntHP.mcntHP_NAME(1), frm.CntHP.mcntHP_NAME(2),
+                                       frm.CntHP.mcntHP_NAME(3), frm.CntHP.mcntHP_NAME(8), frm.CntHP.mcntHP_NAME(9)})
+            For Each txt As Control In New Control() {frm.txt店舗From, frm.txt店舗To, frm.txt日付From, frm.txt仕入先To,
+                                                      frm.txt担当者From, frm.txt委託To, frm.txtレポートFrom, frm.txt年月日To}
+                Assert.True(txt.Visible, txt.Name)
+            Next
+            Assert.False(frm.txt部門From.Visible)
+            Assert.Equal(Now.ToString("yyyy/MM/dd"), frm.txt日付From.Text)
+            Assert.Equal(frm.C_NM_NG, frm.lbl店舗NmFrom.Text)
+            ' Without /DEBUG: F1 F3 F6 F12 F13 only.
+            Dim lstOn As New List(Of Integer)
+            For i As Integer = 1 To 13
+                If frm.CntFP.mcntFPintF_FUNC(i) Then lstOn.Add(i)
+            Next
+            Assert.Equal(New Integer() {1, 3, 6, 12, 13}, lstOn.ToArray)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Start_without_the_database_says_so_and_ends()
+        Dim strBin As String = Path.GetDirectoryName(New Uri(GetType(StartTests).Assembly.CodeBase).LocalPath)
+        Dim strDir As String = TestDb.Create()
+        File.Delete(Path.Combine(strDir, "MT0204.db"))
+        For Each strFile As String In New String() {"MT0204.exe", "lib.dll", "stubs.dll"}
+            File.Copy(Path.Combine(strBin, strFile), Path.Combine(strDir, strFile))
+        Next
+        Dim psi As New ProcessStartInfo("mono", "MT0204.exe") With {.WorkingDirectory = strDir, .UseShellExecute = False}
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        Using proc As Process = Process.Start(psi)
+            ' The message box's OK button is clicked; then the program ends.
+            Dim strOK As String = Xdotool("search --sync --onlyvisible --name ^OK$")
+            Assert.False(proc.HasExited)
+            Xdotool("mousemove --window " & strOK & " 5 5 click 1")
+            Assert.True(proc.WaitForExit(20000))
+        End Using
+    End Sub
+
+    Private Shared Function Xdotool(ByVal strArgs As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using proc As Process = Process.Start(psi)
+            Assert.True(proc.WaitForExit(30000))
+            Return proc.StandardOutput.ReadToEnd.Trim
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub A_code_box_shows_its_name_or_未登録_and_Enter_copies_From_into_To()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            frm.txt仕入先From.Focus()
+            frm.txt仕入先From.Text = "999"
+            ProgramRun.Raise(frm.txt仕入先From, "OnValidated", EventArgs.Empty)
+            Assert.Equal("未登録", frm.lbl仕入先NmFrom.Text)
+
+            ' Enter moves on; leaving the box shows the name and copies it into To.
+            frm.txt仕入先From.Text = "100"
+            ProgramRun.Raise(frm.txt仕入先From, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+            Assert.True(frm.txt仕入先To.Focused)
+            Assert.Equal("山田商事", frm.lbl仕入先NmFrom.Text)
+            Assert.Equal("100", frm.txt仕入先To.Text)
+            Assert.Equal("山田商事", frm.lbl仕入先NmTo.Text)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub The_lookup_and_the_combo_fill_the_code_and_the_name()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            ProgramRun.OnOpen("mfrmMASTER_GET", Sub(f) ProgramRun.Choose(f, 200))
+            ProgramRun.Raise(frm.txt仕入先From, "OnKeyDown", New KeyEventArgs(Keys.Home))
+            Assert.Equal("200", frm.txt仕入先From.Text)
+            Assert.Equal("鈴木物産", frm.lbl仕入先NmFrom.Text)
+
+            frm.cbo担当者To.SelectedIndex = 1
+            ProgramRun.Raise(frm.cbo担当者To, "OnSelectionChangeCommitted", EventArgs.Empty)
+            Assert.Equal("2", frm.txt担当者To.Text)
+            Assert.Equal("田中", frm.lbl担当者NmTo.Text)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub The_calendar_puts_the_picked_date_into_the_box()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            ProgramRun.OnOpen("カレンダー", Sub(f)
+                                                 f.Controls.OfType(Of MonthCalendar).First.SetDate(#1/15/2026#)
+                                                 f.DialogResult = DialogResult.OK
+                                             End Sub)
+            ProgramRun.Raise(frm.txt日付From, "OnKeyDown", New KeyEventArgs(Keys.Home))
+            Assert.Equal("2026/01/15", frm.txt日付From.Text)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F13_changes_the_staff_in_the_header()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            ProgramRun.OnOpen("mfrmMASTER_GET", Sub(f) ProgramRun.Choose(f, 2))
+            frm.CntFP.cntsubFP_KeyDown(13)
+            Assert.Equal("2", frm.CntHP.mcntHP_NAME(8))
+            Assert.Equal("田中", frm.CntHP.mcntHP_NAME(9))
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub F1_is_refused_while_StarFax_runs_and_closes_the_program_otherwise()
+        Dim strFax As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
+        File.WriteAllText(Path.Combine(strFax, "STARFAX.RUN"), "")
+        Environment.SetEnvironmentVariable("STARFAX_SEND_FOLDER", strFax)
+        Dim frmShown As MT0204.frmTemplate = Nothing
+        Try
+            ProgramRun.Run(Shop.Create(), Sub(frm)
+                frmShown = frm
+                Dim strMsg As String = Nothing
+                ProgramRun.OnOpen("確認", Sub(f)
+                                            strMsg = f.Text
+                                            f.Close()
+                                        End Sub)
+                ProgramRun.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.F1))
+                Assert.Equal("確認", strMsg)
+                Assert.True(frm.Visible)
+
+                File.Delete(Path.Combine(strFax, "STARFAX.RUN"))
+                ProgramRun.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.F1))
+                Assert.True(frm.IsDisposed OrElse Not frm.Visible)
+            End Sub)
+        Finally
+            Environment.SetEnvironmentVariable("STARFAX_SEND_FOLDER", Nothing)
+        End Try
+    End Sub
+
+End Class
