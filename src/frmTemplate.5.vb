@@ -132,7 +132,7 @@ Partial Public Class frmTemplate
         Return C_NM_NG
     End Function
 
-    ''' <summary>カレンダーで選んだ日付を mintTag の日付テキストボックスへ入れる。</summary>
+    ''' <summary>カレンダー（日付選択）で選んだ日付を mintTag の日付テキストボックスへ入れる。</summary>
     Private Sub subCalender_Syori()
         Dim objTxt As NnsTextBox.NnsTextBox = Nothing
         For Each txt As NnsTextBox.NnsTextBox In Me.Controls.OfType(Of NnsTextBox.NnsTextBox)()
@@ -141,7 +141,8 @@ Partial Public Class frmTemplate
         If objTxt Is Nothing Then Exit Sub
 
         Dim frmCal As New Form
-        Dim calDate As New MonthCalendar
+        Dim dtpDate As New DateTimePicker
+        Dim btnOK As New Button
         Dim dtmDate As Date
         frmCal.Text = "カレンダー"
         frmCal.FormBorderStyle = FormBorderStyle.FixedDialog
@@ -149,17 +150,23 @@ Partial Public Class frmTemplate
         frmCal.MinimizeBox = False
         frmCal.MaximizeBox = False
         frmCal.ShowInTaskbar = False
-        calDate.MaxSelectionCount = 1
-        If Date.TryParse(objTxt.Text, dtmDate) Then calDate.SetDate(dtmDate)
-        AddHandler calDate.DateSelected, Sub() frmCal.DialogResult = DialogResult.OK
-        frmCal.Controls.Add(calDate)
-        frmCal.ClientSize = calDate.Size
+        frmCal.ClientSize = New Size(256, 40)
+        dtpDate.Format = DateTimePickerFormat.Custom
+        dtpDate.CustomFormat = "yyyy/MM/dd"
+        dtpDate.SetBounds(8, 8, 160, 24)
+        If Date.TryParse(objTxt.Text, dtmDate) Then dtpDate.Value = dtmDate
+        btnOK.Text = "OK"
+        btnOK.DialogResult = DialogResult.OK
+        btnOK.SetBounds(176, 8, 72, 24)
+        frmCal.AcceptButton = btnOK
+        frmCal.Controls.Add(dtpDate)
+        frmCal.Controls.Add(btnOK)
         If frmCal.ShowDialog(Me) = DialogResult.OK Then
             '年月（Tag 3,4）は年月のみ
             If mintTag = C_年月F Or mintTag = C_年月T Then
-                objTxt.Text = calDate.SelectionStart.ToString("yyyy/MM")
+                objTxt.Text = dtpDate.Value.ToString("yyyy/MM")
             Else
-                objTxt.Text = calDate.SelectionStart.ToString("yyyy/MM/dd")
+                objTxt.Text = dtpDate.Value.ToString("yyyy/MM/dd")
             End If
         End If
         frmCal.Dispose()

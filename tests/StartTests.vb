@@ -88,7 +88,7 @@ Public Class StartTests
     Public Sub The_calendar_puts_the_picked_date_into_the_box()
         ProgramRun.Run(Shop.Create(), Sub(frm)
             ProgramRun.OnOpen("カレンダー", Sub(f)
-                                                 f.Controls.OfType(Of MonthCalendar).First.SetDate(#1/15/2026#)
+                                                 f.Controls.OfType(Of DateTimePicker).First.Value = #1/15/2026#
                                                  f.DialogResult = DialogResult.OK
                                              End Sub)
             ProgramRun.Raise(frm.txt日付From, "OnKeyDown", New KeyEventArgs(Keys.Home))
