@@ -115,4 +115,17 @@ Public Class FaxTests
         End Sub)
     End Sub
 
+    <Fact>
+    Public Sub The_screen_takes_the_sheet_settings_from_SYSTM_and_SNAME_999()
+        Dim strDir As String = Shop.Create()
+        TestDb.Exec(strDir, "INSERT INTO SNAME (KAISYA, MAIN, SUB, VALUE1) VALUES (1, 999, 20, 2), (1, 999, 69, 1);")
+        gintNotUse = 0
+        ProgramRun.Run(strDir, Sub(frm)
+            Assert.Equal(2, gintNotUse)
+            Assert.Equal(1, gintAddrType)
+            Assert.Equal(9, frm.gudtSystmInfo.mintHADENGYO)
+            Assert.Equal("テスト商事", frm.gudtSystmInfo.mstrNM)
+        End Sub)
+    End Sub
+
 End Class
