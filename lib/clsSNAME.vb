@@ -7,7 +7,6 @@ Namespace clsSNAME
             Public mintKAISYA As Integer
             Public mintMAIN As Integer
             Public mlngSUB As Long
-            Public mstrNM As String
             Public mdecVALUE1 As Decimal
         End Structure
 
@@ -15,9 +14,9 @@ Namespace clsSNAME
         Public mobjcommDB As clsCommDB.mclsCommDB
         Public mudtSNAME(0) As Data
 
-        ''' <summary>Fills mstrNM and mdecVALUE1 of mudtSNAME(0); False when the key has no row.</summary>
+        ''' <summary>Fills mdecVALUE1 of mudtSNAME(0); False when the key has no row.</summary>
         Public Function fncその他名_get() As Boolean
-            Dim cmd As New OracleCommand("SELECT NM, VALUE1 FROM SNAME WHERE KAISYA = :KAISYA AND MAIN = :MAIN AND SUB = :SUB", mcnnMate)
+            Dim cmd As New OracleCommand("SELECT VALUE1 FROM SNAME WHERE KAISYA = :KAISYA AND MAIN = :MAIN AND SUB = :SUB", mcnnMate)
             With mudtSNAME(0)
                 cmd.Parameters.Add(New OracleParameter("KAISYA", .mintKAISYA))
                 cmd.Parameters.Add(New OracleParameter("MAIN", .mintMAIN))
@@ -25,7 +24,6 @@ Namespace clsSNAME
             End With
             Using dr As OracleDataReader = cmd.ExecuteReader()
                 If Not dr.Read() Then Return False
-                mudtSNAME(0).mstrNM = dr.Item("NM").ToString
                 mudtSNAME(0).mdecVALUE1 = CDec(dr.Item("VALUE1"))
             End Using
             Return True

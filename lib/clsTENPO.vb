@@ -6,7 +6,6 @@ Namespace clsTENPO
         Public Structure Data
             Public mintKAISYA As Integer
             Public mintCD As Integer
-            Public mstrNM As String
             Public mstrADDR1 As String
             Public mstrADDR2 As String
             Public mstrTEL As String
@@ -17,15 +16,14 @@ Namespace clsTENPO
         Public mobjcommDB As clsCommDB.mclsCommDB
         Public mudtTENPO(0) As Data
 
-        ''' <summary>Fills name, address, TEL and FAX of mudtTENPO(0); False when the store has no row.</summary>
+        ''' <summary>Fills address, TEL and FAX of mudtTENPO(0); False when the store has no row.</summary>
         Public Function fnc店舗_get() As Boolean
-            Dim cmd As New OracleCommand("SELECT NM, ADDR1, ADDR2, TEL, FAX FROM TENPO WHERE KAISYA = :KAISYA AND CD = :CD", mcnnMate)
+            Dim cmd As New OracleCommand("SELECT ADDR1, ADDR2, TEL, FAX FROM TENPO WHERE KAISYA = :KAISYA AND CD = :CD", mcnnMate)
             cmd.Parameters.Add(New OracleParameter("KAISYA", mudtTENPO(0).mintKAISYA))
             cmd.Parameters.Add(New OracleParameter("CD", mudtTENPO(0).mintCD))
             Using dr As OracleDataReader = cmd.ExecuteReader()
                 If Not dr.Read() Then Return False
                 With mudtTENPO(0)
-                    .mstrNM = dr.Item("NM").ToString
                     .mstrADDR1 = dr.Item("ADDR1").ToString
                     .mstrADDR2 = dr.Item("ADDR2").ToString
                     .mstrTEL = dr.Item("TEL").ToString

@@ -5,7 +5,6 @@
 Namespace System.Data.OracleClient
 
     Public Class OracleConnection
-        Implements IDisposable
 
         Public Property ConnectionString As String
         Friend mcnnSqlite As Mono.Data.Sqlite.SqliteConnection
@@ -36,10 +35,6 @@ Namespace System.Data.OracleClient
 
         Public Sub Close()
             If mcnnSqlite IsNot Nothing Then mcnnSqlite.Close()
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
         End Sub
     End Class
 
