@@ -78,6 +78,7 @@ Module modMT0204
     Public Sub Main()
         Application.EnableVisualStyles()
         Call New frmMT0204().ShowDialog()
+        gFrmプリント範囲.Dispose()
     End Sub
 
 End Module

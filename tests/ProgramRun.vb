@@ -23,17 +23,10 @@ Public Class ProgramRun
                                      End Sub
                              End Sub
         frm.ShowDialog()
-        ' Mono's finalizer of an undisposed dialog fails once its owner is disposed: dispose owned first.
-        For Each frmOpened As Form In mlstOpened
-            frmOpened.Dispose()
-        Next
-        mlstOpened.Clear()
+        ' As modMT0204.Main does once frmMT0204 has returned.
         MT0204.modMT0204.gFrmプリント範囲.Dispose()
-        frm.Dispose()
         If exFail IsNot Nothing Then Throw New Exception("in the program: " & exFail.Message, exFail)
     End Sub
-
-    Private Shared mlstOpened As New List(Of Form)
 
     ''' <summary>Once a form with this title or type name is open, hands it to act (a timer on the screen's thread).</summary>
     Public Shared Sub OnOpen(ByVal strName As String, ByVal act As Action(Of Form))
@@ -42,7 +35,6 @@ Public Class ProgramRun
                                  For Each frm As Form In Application.OpenForms
                                      If frm.Text = strName OrElse frm.GetType.Name = strName Then
                                          tmr.Stop()
-                                         mlstOpened.Add(frm)
                                          act(frm)
                                          Exit Sub
                                      End If
@@ -50,6 +42,28 @@ Public Class ProgramRun
                              End Sub
         tmr.Start()
     End Sub
+
+    ''' <summary>Starts MT0204.exe as a user does, as its own process in strDir (a Shop or TestDb folder), STARFAX_SEND_FOLDER strFax.</summary>
+    Public Shared Function Start(ByVal strDir As String, Optional ByVal strFax As String = "") As Process
+        Dim strBin As String = Path.GetDirectoryName(New Uri(GetType(ProgramRun).Assembly.CodeBase).LocalPath)
+        For Each strFile As String In New String() {"MT0204.exe", "lib.dll", "stubs.dll", Path.Combine("INI", "MT0204_FAX発注.xml")}
+            File.Copy(Path.Combine(strBin, strFile), Path.Combine(strDir, strFile))
+        Next
+        Dim psi As New ProcessStartInfo("mono", "MT0204.exe") With {.WorkingDirectory = strDir, .UseShellExecute = False,
+                                                                    .RedirectStandardOutput = True, .RedirectStandardError = True}
+        psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables("STARFAX_SEND_FOLDER") = strFax
+        Return Process.Start(psi)
+    End Function
+
+    ''' <summary>Runs xdotool (keys, clicks, window search on the test's display); returns the first line it prints.</summary>
+    Public Shared Function Xdotool(ByVal strArgs As String) As String
+        Dim psi As New ProcessStartInfo("xdotool", strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Using proc As Process = Process.Start(psi)
+            Assert.True(proc.WaitForExit(30000))
+            Return proc.StandardOutput.ReadToEnd.Split(ChrW(10))(0).Trim
+        End Using
+    End Function
 
     ''' <summary>Raises a control's own input event (OnKeyDown, OnDoubleClick, …) as typing or the mouse would.</summary>
     Public Shared Sub Raise(ByVal ctl As Control, ByVal strOn As String, ByVal e As EventArgs)

@@ -26,30 +26,17 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_without_the_database_says_so_and_ends()
-        Dim strBin As String = Path.GetDirectoryName(New Uri(GetType(StartTests).Assembly.CodeBase).LocalPath)
         Dim strDir As String = TestDb.Create()
         File.Delete(Path.Combine(strDir, "MT0204.db"))
-        For Each strFile As String In New String() {"MT0204.exe", "lib.dll", "stubs.dll"}
-            File.Copy(Path.Combine(strBin, strFile), Path.Combine(strDir, strFile))
-        Next
-        Dim psi As New ProcessStartInfo("mono", "MT0204.exe") With {.WorkingDirectory = strDir, .UseShellExecute = False}
-        psi.EnvironmentVariables("MONO_IOMAP") = "all"
-        Using proc As Process = Process.Start(psi)
+        Using proc As Process = ProgramRun.Start(strDir)
             ' The message box's OK button is clicked; then the program ends.
-            Dim strOK As String = Xdotool("search --sync --onlyvisible --name ^OK$")
+            Dim strOK As String = ProgramRun.Xdotool("search --sync --onlyvisible --name ^OK$")
             Assert.False(proc.HasExited)
-            Xdotool("mousemove --window " & strOK & " 5 5 click 1")
+            ProgramRun.Xdotool("mousemove --window " & strOK & " 5 5 click 1")
             Assert.True(proc.WaitForExit(20000))
+            Assert.Equal(0, proc.ExitCode)
         End Using
     End Sub
-
-    Private Shared Function Xdotool(ByVal strArgs As String) As String
-        Dim psi As New ProcessStartInfo("xdotool", strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Using proc As Process = Process.Start(psi)
-            Assert.True(proc.WaitForExit(30000))
-            Return proc.StandardOutput.ReadToEnd.Trim
-        End Using
-    End Function
 
     <Fact>
     Public Sub A_code_box_shows_its_name_or_未登録_and_Enter_copies_From_into_To()
@@ -107,30 +94,26 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub F1_is_refused_while_StarFax_runs_and_closes_the_program_otherwise()
+    Public Sub F1_is_refused_while_StarFax_runs_and_ends_the_program_otherwise()
         Dim strFax As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Guid.NewGuid.ToString("N"))).FullName
         File.WriteAllText(Path.Combine(strFax, "STARFAX.RUN"), "")
-        Environment.SetEnvironmentVariable("STARFAX_SEND_FOLDER", strFax)
-        Dim frmShown As MT0204.frmTemplate = Nothing
-        Try
-            ProgramRun.Run(Shop.Create(), Sub(frm)
-                frmShown = frm
-                Dim strMsg As String = Nothing
-                ProgramRun.OnOpen("確認", Sub(f)
-                                            strMsg = f.Text
-                                            f.Close()
-                                        End Sub)
-                ProgramRun.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.F1))
-                Assert.Equal("確認", strMsg)
-                Assert.True(frm.Visible)
+        Using proc As Process = ProgramRun.Start(Shop.Create(), strFax)
+            Dim tskOut As Threading.Tasks.Task(Of String) = proc.StandardOutput.ReadToEndAsync()
+            Dim tskErr As Threading.Tasks.Task(Of String) = proc.StandardError.ReadToEndAsync()
+            Dim strScreen As String = ProgramRun.Xdotool("search --sync --onlyvisible --name ^MT0204")
+            ProgramRun.Xdotool("windowfocus --sync " & strScreen & " key F1")
+            ' The refusal's OK is clicked; the program goes on.
+            Dim strOK As String = ProgramRun.Xdotool("search --sync --onlyvisible --name ^OK$")
+            ProgramRun.Xdotool("mousemove --window " & strOK & " 5 5 click 1")
+            Assert.False(proc.WaitForExit(1000))
 
-                File.Delete(Path.Combine(strFax, "STARFAX.RUN"))
-                ProgramRun.Raise(frm, "OnKeyDown", New KeyEventArgs(Keys.F1))
-                Assert.True(frm.IsDisposed OrElse Not frm.Visible)
-            End Sub)
-        Finally
-            Environment.SetEnvironmentVariable("STARFAX_SEND_FOLDER", Nothing)
-        End Try
+            ' StarFax ended: F1 on the panel (without a window manager the keyboard does not come back) ends it cleanly.
+            File.Delete(Path.Combine(strFax, "STARFAX.RUN"))
+            ProgramRun.Xdotool("mousemove --window " & ProgramRun.Xdotool("search --onlyvisible --name ^F1$") & " 5 5 click 1")
+            Assert.True(proc.WaitForExit(20000))
+            Assert.Equal(0, proc.ExitCode)
+            Assert.DoesNotContain("Unhandled Exception", tskOut.Result & tskErr.Result)
+        End Using
     End Sub
 
 End Class
