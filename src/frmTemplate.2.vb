@@ -1013,7 +1013,7 @@ Partial Public Class frmTemplate
                     End If
 
                     'ToのTabIndexが最初の場合
-                    If gudt項目Data(i).mintToTxtFlag = 0 Then
+                    If gudt項目Data(i).mintToTxtFlag = 1 Then
                         If intTabIndexFirst > Me.txtメーカーTo.TabIndex Then
                             mtxtBoxFirst = Me.txtメーカーTo
                             intTabIndexFirst = Me.txtメーカーTo.TabIndex
@@ -1028,7 +1028,7 @@ Partial Public Class frmTemplate
                     End If
 
                     'ToのTabIndexが最終の場合
-                    If gudt項目Data(i).mintToTxtFlag = 0 Then
+                    If gudt項目Data(i).mintToTxtFlag = 1 Then
                         If intTabIndexLast < Me.txtメーカーTo.TabIndex Then
                             mtxtBoxLast = Me.txtメーカーTo
                             intTabIndexLast = Me.txtメーカーTo.TabIndex

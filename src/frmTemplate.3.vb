@@ -268,8 +268,12 @@ Partial Public Class frmTemplate
         If gudt項目Data.Length > 21 Then
             txt年月日２From.Text = Format(CInt(gudt項目Data(21).mlngInitFrom), "0000/00/00")
             txt年月日２To.Text = Format(CInt(gudt項目Data(21).mlngInitTo), "0000/00/00")
+        End If
+        If gudt項目Data.Length > 22 Then
             txt年月日３From.Text = Format(CInt(gudt項目Data(22).mlngInitFrom), "0000/00/00")
             txt年月日３To.Text = Format(CInt(gudt項目Data(22).mlngInitTo), "0000/00/00")
+        End If
+        If gudt項目Data.Length > 23 Then
             txt年月日４From.Text = Format(CInt(gudt項目Data(23).mlngInitFrom), "0000/00/00")
             txt年月日４To.Text = Format(CInt(gudt項目Data(23).mlngInitTo), "0000/00/00")
         End If

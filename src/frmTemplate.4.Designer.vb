@@ -59,7 +59,7 @@ Partial Class frmTemplate
         Me.txt商品To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt商品To.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.txt商品To.Location = New System.Drawing.Point(976, 120)
-        Me.txt商品To.MaxLength = 9
+        Me.txt商品To.MaxLength = 13
         Me.txt商品To.Name = "txt商品To"
         Me.txt商品To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.DEFAULT
         Me.txt商品To.NnsDecimal = 0
@@ -147,7 +147,7 @@ Partial Class frmTemplate
         Me.txt商品From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt商品From.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.txt商品From.Location = New System.Drawing.Point(720, 120)
-        Me.txt商品From.MaxLength = 9
+        Me.txt商品From.MaxLength = 13
         Me.txt商品From.Name = "txt商品From"
         Me.txt商品From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.DEFAULT
         Me.txt商品From.NnsDecimal = 0

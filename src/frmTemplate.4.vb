@@ -347,6 +347,7 @@ Partial Public Class frmTemplate
                 End If
             End If
         End With
+        frmMASTER_GET.Dispose()
         Return lngRtn
     End Function
     Private Sub cbo_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles cbo店舗From.DropDown, cbo店舗To.DropDown, cbo部門From.DropDown, cbo部門To.DropDown, _
@@ -414,7 +415,7 @@ Partial Public Class frmTemplate
 
 #Region "日付区分"
 
-    Private Sub rbn1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbn1_3.CheckedChanged _
+    Private Sub rbn1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles rbn1_1.CheckedChanged, rbn1_2.CheckedChanged, rbn1_3.CheckedChanged _
     , rbn1_4.CheckedChanged, rbn1_5.CheckedChanged, rbn1_6.CheckedChanged _
     , rbn1_7.CheckedChanged, rbn1_8.CheckedChanged
         rbn1_1.ForeColor = Color.Black

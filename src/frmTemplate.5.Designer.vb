@@ -196,7 +196,7 @@ Partial Class frmTemplate
         Me.txt仕入先To.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt仕入先To.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.txt仕入先To.Location = New System.Drawing.Point(356, 312)
-        Me.txt仕入先To.MaxLength = 5
+        Me.txt仕入先To.MaxLength = 6
         Me.txt仕入先To.Name = "txt仕入先To"
         Me.txt仕入先To.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.Half_Byte
         Me.txt仕入先To.NnsDecimal = 0
@@ -238,7 +238,7 @@ Partial Class frmTemplate
         Me.txt仕入先From.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.txt仕入先From.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.txt仕入先From.Location = New System.Drawing.Point(120, 311)
-        Me.txt仕入先From.MaxLength = 4
+        Me.txt仕入先From.MaxLength = 6
         Me.txt仕入先From.Name = "txt仕入先From"
         Me.txt仕入先From.NnsCharMode = NnsTextBox.NnsTextBox.CHAR_MODE.Half_Byte
         Me.txt仕入先From.NnsDecimal = 0

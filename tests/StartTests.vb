@@ -72,6 +72,30 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub Choosing_a_date_kind_raises_its_key()
+        ProgramRun.Run(Shop.Create(), Sub(frm)
+            Dim lstKey As New List(Of Integer)
+            AddHandler frm.Frmプリント範囲_Out, Sub(intKey) lstKey.Add(intKey)
+            frm.rbn1_1.Checked = True
+            frm.rbn1_2.Checked = True
+            frm.rbn1_3.Checked = True
+            Assert.Equal({31, 32, 33}, lstKey)
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub The_screen_starts_on_the_first_shown_box()
+        ' A definition whose first row is the maker's free-text row (flag 2, no To box), then the store.
+        Dim strXML As String = Path.Combine(TestDb.Create(), "INI", "Maker.xml")
+        File.WriteAllText(strXML, "<XmlData><項目 No=""0""><mstrMemo1>T</mstrMemo1></項目>" &
+                          "<項目 No=""1""><mintFlag>1</mintFlag><mintIndex>2</mintIndex><mintTabStop>1</mintTabStop><mintNnsMaxByte>3</mintNnsMaxByte><mintToTxtFlag>1</mintToTxtFlag><mlngInitTo>999</mlngInitTo></項目>" &
+                          "<項目 No=""8""><mintFlag>2</mintFlag><mintIndex>1</mintIndex><mintTabStop>1</mintTabStop><mintNnsMaxByte>4</mintNnsMaxByte></項目></XmlData>")
+        Dim frm As New MT0204.frmTemplate(TestDb.Start(Path.GetDirectoryName(Path.GetDirectoryName(strXML))), strXML)
+        Assert.Same(frm.txt店舗From, frm.ActiveControl)
+        frm.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub The_calendar_puts_the_picked_date_into_the_box()
         ProgramRun.Run(Shop.Create(), Sub(frm)
             ProgramRun.OnOpen("カレンダー", Sub(f)
