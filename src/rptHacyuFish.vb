@@ -303,7 +303,7 @@ Public Class rptHacyuFish
         '帳票定型文（0:発注時のメッセージ）
         Dim wMEMO_FLAG As Integer = gFrmプリント範囲.gudt項目Data(0).mintNoteFlag
         ' With note flag 2, the header labels are retitled, the DKINS column and its grid lines
-        ' are hidden, and the remarks box moves to where DKINS stood. UKINS is formatted without
+        ' are hidden, and the remarks box takes DKINS's place and width. UKINS is formatted without
         ' decimals.
         If wMEMO_FLAG = 2 Then
             With Me
@@ -326,8 +326,9 @@ Public Class rptHacyuFish
                 Dim wSize As New SizeF
                 wSize.Width = .txtDKINS.Size.Width + .txtBIKO.Size.Width
                 wSize.Height = .txtBIKO.Size.Height
-                ' The remarks box takes the left position of the hidden DKINS column.
+                ' The remarks box takes the place of the hidden DKINS column and its width too.
                 .txtBIKO.Location = .txtDKINS.Location
+                .txtBIKO.Size = wSize
             End With
         End If
 
@@ -421,9 +422,13 @@ Public Class rptHacyuFish
 
     End Sub
     Private Sub GroupHeader5_AfterPrint(ByVal sender As Object, ByVal e As EventArgs) Handles GroupHeader5.AfterPrint
-        ' Item numbering and the page line count start again at 1 each time the slip header
-        ' prints.
+        ' The page line count starts again each time the slip header prints, also where it repeats
+        ' on a continuation page.
         mintLineCnt = 0
+    End Sub
+
+    Private Sub GroupFooter5_AfterPrint(ByVal sender As Object, ByVal e As EventArgs) Handles GroupFooter5.AfterPrint
+        ' The slip footer prints once, at the end of the slip.
         mintLineGyo = 0
         '伝票を変えるとき、行番号をリセットする。
     End Sub
@@ -439,7 +444,7 @@ Public Class rptHacyuFish
             Me.txtPageNum.Visible = False
             Me.lblHifun.Visible = False
         Else
-            Me.txtPageTotal.Visible = False
+            Me.txtPageTotal.Visible = True
             Me.txtPageNum.Visible = True
             Me.lblHifun.Visible = True
         End If

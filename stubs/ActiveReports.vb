@@ -12,7 +12,7 @@
 ' Run() lays the report out twice: the first pass only counts the pages of each group, so a
 ' PageCount summary holds its number before the header's BeforePrint; the second pass draws the
 ' pages (A4 portrait, 96 dpi) into Document.Pages. The report's events run in both passes.
-' Headers repeated on a continuation page (RepeatStyle) raise no events.
+' Headers repeated on a continuation page (RepeatStyle) raise their events again.
 Namespace DataDynamics.ActiveReports
 
     Public Enum GroupKeepTogether
@@ -368,17 +368,17 @@ Namespace DataDynamics.ActiveReports
             mgrpPage = Nothing
         End Sub
 
-        ''' <summary>Prints a section at msngY: binds fields, raises its events (not for a repeated
-        ''' header), breaks the page as NewPage and the space left say, fills summaries, draws it.</summary>
+        ''' <summary>Prints a section at msngY: binds fields, raises its events, breaks the page as
+        ''' NewPage and the space left say (not for a repeated header), fills summaries, draws it.</summary>
         Private Sub subPrint(ByVal objSec As Section, Optional ByVal blnRepeat As Boolean = False)
             If objSec Is Nothing Then Exit Sub
             Dim blnFlow As Boolean = Not blnRepeat AndAlso Not TypeOf objSec Is PageHeader AndAlso Not TypeOf objSec Is PageFooter
             If blnFlow AndAlso mblnBreak AndAlso 0 < objSec.Height Then subNewPage()
+            For Each objText As TextBox In fncTextBoxes(objSec)
+                If objText.DataField <> "" AndAlso objText.SummaryType = SummaryType.None Then objText.Value = Fields(objText.DataField).Value
+            Next
+            objSec.subRaise(0)
             If Not blnRepeat Then
-                For Each objText As TextBox In fncTextBoxes(objSec)
-                    If objText.DataField <> "" AndAlso objText.SummaryType = SummaryType.None Then objText.Value = Fields(objText.DataField).Value
-                Next
-                objSec.subRaise(0)
                 If blnFlow AndAlso mblnBody AndAlso (objSec.NewPage = NewPage.Before OrElse fncBottom() < msngY + objSec.Height) Then subNewPage()
                 If TypeOf objSec Is GroupHeader Then CType(objSec, GroupHeader).mintFirst = mintPage
             End If
@@ -395,11 +395,11 @@ Namespace DataDynamics.ActiveReports
                         End If
                 End Select
             Next
-            If Not blnRepeat Then objSec.subRaise(1)
+            objSec.subRaise(1)
             If mblnDraw Then subDraw(objSec)
             msngY += objSec.Height
+            objSec.subRaise(2)
             If Not blnRepeat Then
-                objSec.subRaise(2)
                 If TypeOf objSec Is Detail OrElse TypeOf objSec Is GroupFooter Then mblnBody = True
                 If objSec.NewPage = NewPage.After Then mblnBreak = True
             End If

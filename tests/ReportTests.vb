@@ -51,15 +51,16 @@ Public Class ReportTests
         Dim lstSlips As New List(Of String)
         ' The stand-in lays the report out twice; the second pass (drawing pages) is recorded.
         AddHandler rpt.Sections("Detail").AfterPrint, Sub() If 0 < rpt.Document.Pages.Count Then lstLines.Add(rpt.Document.Pages.Count & ":" & Ctl(rpt, "Detail", 3).Text & ":" & Ctl(rpt, "Detail", 0).Text)
-        AddHandler rpt.Sections("GroupFooter5").AfterPrint, Sub() If 0 < rpt.Document.Pages.Count Then lstSlips.Add(Ctl(rpt, "GroupHeader5", 31).Visible & " " &
+        AddHandler rpt.Sections("GroupFooter5").AfterPrint, Sub() If 0 < rpt.Document.Pages.Count Then lstSlips.Add(Ctl(rpt, "GroupHeader5", 30).Visible & " " & Ctl(rpt, "GroupHeader5", 31).Visible & " " &
                                                                        Ctl(rpt, "GroupFooter5", 2).Text & " " & Ctl(rpt, "GroupFooter5", 10).Text & " " & Ctl(rpt, "GroupFooter5", 11).Text)
         gdtbTable = Rows("1,10,至急", "1,10,至急", "1,10,至急", "1,11,午前")
         gintRow = 0
         rpt.Run()
 
+        ' lines numbered per slip across its pages (its header repeats on page 2), the memo on its first line only
         Assert.Equal({"1:1:至急", "1:2:", "2:3:", "3:1:午前"}, lstLines)
-        ' page number shown only for a slip of two pages or more
-        Assert.Equal({"True 6 3,001.50 2,100.75", "False 2 1,000.50 700.25"}, lstSlips)
+        ' page number and page total shown only for a slip of two pages or more
+        Assert.Equal({"True True 6 3,001.50 2,100.75", "False False 2 1,000.50 700.25"}, lstSlips)
         Assert.Equal(3, rpt.Document.Pages.Count)
     End Sub
 
