@@ -196,11 +196,12 @@ Public Class frmMT0204
                 For intIdx As Integer = intFirst To gintRow - 1
                     intRet = UpDateFaxFied(gdtbTable.Rows(intIdx))     ' DB更新
                 Next
+            Else
+                intRet = -1
             End If
 
             ' AddListView shows success only for values above zero. After the update intRet holds
-            ' the ExecuteNonQuery result; when SendFax failed, its own return value is passed
-            ' through unchanged.
+            ' the ExecuteNonQuery result; when SendFax failed, whatever its code, -1 is passed.
             AddListView(intRet)     ' 一覧を表示
         End While
 
@@ -527,14 +528,14 @@ Public Class frmMT0204
 
                     Dim myProc As New Process()
                     myProc.StartInfo.FileName = strFilePath
-                    myProc.Start()
-
+                    ' Exited is hooked before the start, so a program that ends at once still
+                    ' enables the screen; Invoke runs DispResult only after this key is handled.
                     myProc.EnableRaisingEvents = True
+                    AddHandler myProc.Exited, AddressOf Proc_Exit
+                    myProc.Start()
 
                     '送信確認中は非活性にする
                     mFrmプリント範囲.Enabled = False
-
-                    AddHandler myProc.Exited, AddressOf Proc_Exit
 
                 End If
 
@@ -807,7 +808,7 @@ Public Class frmMT0204
 
             If (.txt年月日From.Visible = True And .txt年月日To.Visible = False) Or _
                (.txt年月日From.Visible = True And .txt年月日To.Visible = True And strStartCode = strEndCode) Then
-                strSQL = strSQL & "  and A.NDATE = " & SqlNumber(.txt年月日From.Text)
+                strSQL = strSQL & "  and A.NDATE = " & SqlNumber(Replace(.txt年月日From.Text, "/", ""))
             ElseIf (.txt年月日From.Visible = True And .txt年月日To.Visible = True) And _
                      (.txt年月日From.Text <> "0" Or .txt年月日To.Text <> "9999/99/99") Then
                 strSQL = strSQL & " and A.NDATE BETWEEN " & SqlNumber(Replace(.txt年月日From.Text, "/", "")) & _

@@ -79,8 +79,10 @@ Public Class FaxTests
     <Fact>
     Public Sub F5_previews_a_page_per_slip_and_F8_lists_the_rows_without_sending()
         Dim strDir As String = Orders()
+        TestDb.Exec(strDir, "UPDATE HACYU SET NDATE = 20240115 WHERE DENP = 1003")
         Dim intPages As Integer = -1
         Dim intRows As Integer = -1
+        Dim intDayRows As Integer = -1
         ProgramRun.Run(strDir, Sub(frm)
             ProgramRun.OnOpen("frmView", Sub(f)
                                             intPages = CType(f, MT0204.frmView).Viewer1.Document.Pages.Count
@@ -92,9 +94,19 @@ Public Class FaxTests
                                              f.Close()
                                          End Sub)
             frm.CntFP_cntFkey_Down(8)
+
+            ' One 納品日 (a definition whose bounds are alike), typed with slashes.
+            frm.gudt項目Data(20).mlngInitTo = frm.gudt項目Data(20).mlngInitFrom
+            frm.txt年月日From.Text = "2024/01/15"
+            ProgramRun.OnOpen("frmDebug", Sub(f)
+                                             intDayRows = gdtbTable.Rows.Count
+                                             f.Close()
+                                         End Sub)
+            frm.CntFP_cntFkey_Down(8)
         End Sub)
         Assert.Equal(3, intPages)
         Assert.Equal(4, intRows)
+        Assert.Equal(1, intDayRows)
         Assert.Equal(4, Unsent(strDir))
     End Sub
 
