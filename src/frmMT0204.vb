@@ -98,7 +98,7 @@ Public Class frmMT0204
             gintIni端末 = .Xml初期設定.Xml端末
             gstrIni端末名称 = .Xml初期設定.Xml端末名称
             glngIni担当者 = .Xml初期設定.Xml担当者
-            gintInt複数起動 = .Xml初期設定.Xml複数起動
+            gintIni複数起動 = .Xml初期設定.Xml複数起動
             gstrIniオラクル = .Xml初期設定.Xmlオラクル
             gstrIniCSV_READ_PATH = .Xml初期設定.XmlCSV_READ_PATH
             gstrIniCSV_READ_PATHLast = .Xml初期設定.XmlCSV_READ_PATHLast
@@ -174,7 +174,7 @@ Public Class frmMT0204
 
         With mFrmプリント範囲.CntFP
             .mcntFPstrMsg = "ＦＡＸデータの作成中です　・・・　"
-            .cntsubFP_Disp(5)
+            .cntsubFP_Disp(enmControlPanel.prgBar)
             .Refresh()
         End With
 
@@ -194,7 +194,7 @@ Public Class frmMT0204
             ' fax is updated, so each of its slips is marked.
             If intRet = 0 Then
                 For intIdx As Integer = intFirst To gintRow - 1
-                    intRet = UpDateFaxFied(gdtbTable.Rows(intIdx))     ' DB更新
+                    intRet = UpDateFaxField(gdtbTable.Rows(intIdx))     ' DB更新
                 Next
             Else
                 intRet = -1
@@ -207,7 +207,7 @@ Public Class frmMT0204
 
         With mFrmプリント範囲.CntFP
             .mcntFPstrMsg = "ＦＡＸデータを作成しました。スターＦＡＸで確認出来ます。"
-            .cntsubFP_Disp(5)
+            .cntsubFP_Disp(enmControlPanel.prgBar)
             .Refresh()
         End With
 
@@ -261,7 +261,7 @@ Public Class frmMT0204
         Dim intItems As Short = 0       ' FaxConvert A引数
         Dim intMode As Short = 0        ' FaxConvert B引数
         Dim intWdRange As Short = 0     ' FaxConvert C引数
-        Dim intExecMOde As Short = 1    ' FaxConvert D引数
+        Dim intExecMode As Short = 1    ' FaxConvert D引数
 
         ' Tiffファイルパス取得
         strTmpFile = Application.StartupPath & "\FAX\Temp.Tiff"
@@ -290,7 +290,7 @@ Public Class frmMT0204
                 ' B引数：0:B5/2枚目出力 1:1枚目
                 ' C引数：0:A4-B5-B4 1:A3-A4-B5-B4 2:B5-B4
                 ' D引数：0:本体モード(遅い) 1:ライブラリモード(高速）
-                intRet = .AxSfwDoc1.ConvertStarFaxFile(strTmpFile, strDestFile, intItems, intMode, intWdRange, intExecMOde)
+                intRet = .AxSfwDoc1.ConvertStarFaxFile(strTmpFile, strDestFile, intItems, intMode, intWdRange, intExecMode)
 
                 If intRet = 0 Then
                     intRet = mFrmプリント範囲.AxSTARFAX1.FaxSendEx(strSiireNm, strDestFile, strDestFax, "")
@@ -338,7 +338,7 @@ Public Class frmMT0204
     ''' slip number, limited like the select to FAX orders (HAHOU 2) that are not deleted. The row
     ''' values come from NVL'd select columns, so none is null.
     ''' </summary>
-    Private Function UpDateFaxFied(ByVal row As DataRow) As Integer
+    Private Function UpDateFaxField(ByVal row As DataRow) As Integer
 
         Dim strSQL As String = ""
 
@@ -371,25 +371,25 @@ Public Class frmMT0204
         End If
 
         With mFrmプリント範囲.CntFP
-            .mcntFPintF_FUNC(1) = True
-            .mcntFPintF_FUNC(3) = True
+            .mcntFPintF_FUNC(enmTEMPLATE.F1_BACK) = True
+            .mcntFPintF_FUNC(enmTEMPLATE.F3_AGENT) = True
             ' Keys 5 and 8 (preview and data dump) are offered only when /DEBUG was given.
-            .mcntFPintF_FUNC(5) = gblnDebug
-            .mcntFPintF_FUNC(6) = True
-            .mcntFPintF_FUNC(7) = False
-            .mcntFPintF_FUNC(8) = gblnDebug
-            .mcntFPintF_FUNC(12) = True
-            .mcntFPintF_FUNC(13) = True
+            .mcntFPintF_FUNC(enmTEMPLATE.F5_PRINT) = gblnDebug
+            .mcntFPintF_FUNC(enmTEMPLATE.F6_EDIT) = True
+            .mcntFPintF_FUNC(enmTEMPLATE.F7_INSERT) = False
+            .mcntFPintF_FUNC(enmTEMPLATE.F8_DELETE) = gblnDebug
+            .mcntFPintF_FUNC(enmTEMPLATE.F12_EXEC) = True
+            .mcntFPintF_FUNC(frmTemplate.C_F担当) = True
         End With
         With mFrmプリント範囲
-            .Fkey(1) = True
-            .Fkey(3) = True
-            .Fkey(5) = gblnDebug
-            .Fkey(6) = True
-            .Fkey(7) = False
-            .Fkey(8) = gblnDebug
-            .Fkey(12) = True
-            .Fkey(13) = True
+            .Fkey(enmTEMPLATE.F1_BACK) = True
+            .Fkey(enmTEMPLATE.F3_AGENT) = True
+            .Fkey(enmTEMPLATE.F5_PRINT) = gblnDebug
+            .Fkey(enmTEMPLATE.F6_EDIT) = True
+            .Fkey(enmTEMPLATE.F7_INSERT) = False
+            .Fkey(enmTEMPLATE.F8_DELETE) = gblnDebug
+            .Fkey(enmTEMPLATE.F12_EXEC) = True
+            .Fkey(frmTemplate.C_F担当) = True
         End With
 
         ' FAXフォルダが無かったら作成
@@ -722,8 +722,8 @@ Public Class frmMT0204
             strSQL = strSQL & "   and A.DELDATE = 0 "
 
             '店舗         From To
-            Dim strStartCode As String = mFrmプリント範囲.gudt項目Data(1).mlngInitFrom.ToString
-            Dim strEndCode As String = mFrmプリント範囲.gudt項目Data(1).mlngInitTo.ToString
+            Dim strStartCode As String = mFrmプリント範囲.gudt項目Data(frmTemplate.C_店舗).mlngInitFrom.ToString
+            Dim strEndCode As String = mFrmプリント範囲.gudt項目Data(frmTemplate.C_店舗).mlngInitTo.ToString
 
             ' Range rule, repeated for each field below. With only From visible, or with both
             ' visible and equal initial bounds, From is matched exactly. With both visible and
@@ -740,8 +740,8 @@ Public Class frmMT0204
             End If
 
             '発注日         From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(3).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(3).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_日付).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_日付).mlngInitTo.ToString
 
             ' Slashes are removed before parsing, e.g. 1234/56/78 becomes 12345678. Here the
             ' untouched defaults are the fixed texts 0 and 9999/99/99 rather than the initial
@@ -755,8 +755,8 @@ Public Class frmMT0204
             End If
 
             '仕入先         From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(7).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(7).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_仕入先).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_仕入先).mlngInitTo.ToString
 
             If (.txt仕入先From.Visible = True And .txt仕入先To.Visible = False) Or _
                (.txt仕入先From.Visible = True And .txt仕入先To.Visible = True And strStartCode = strEndCode) Then
@@ -767,8 +767,8 @@ Public Class frmMT0204
             End If
 
             '委託           From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(13).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(13).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_委託).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_委託).mlngInitTo.ToString
 
             If (.txt委託From.Visible = True And .txt委託To.Visible = False) Or _
                (.txt委託From.Visible = True And .txt委託To.Visible = True And strStartCode = strEndCode) Then
@@ -779,8 +779,8 @@ Public Class frmMT0204
             End If
 
             '担当者         From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(11).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(11).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_担当者).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_担当者).mlngInitTo.ToString
 
             If (.txt担当者From.Visible = True And .txt担当者To.Visible = False) Or _
                (.txt担当者From.Visible = True And .txt担当者To.Visible = True And strStartCode = strEndCode) Then
@@ -791,8 +791,8 @@ Public Class frmMT0204
             End If
 
             'レポート       From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(14).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(14).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_レポート).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_レポート).mlngInitTo.ToString
 
             If (.txtレポートFrom.Visible = True And .txtレポートTo.Visible = False) Or _
                (.txtレポートFrom.Visible = True And .txtレポートTo.Visible = True And strStartCode = strEndCode) Then
@@ -803,8 +803,8 @@ Public Class frmMT0204
             End If
 
             '年月日         From To
-            strStartCode = mFrmプリント範囲.gudt項目Data(20).mlngInitFrom.ToString
-            strEndCode = mFrmプリント範囲.gudt項目Data(20).mlngInitTo.ToString
+            strStartCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_年月日).mlngInitFrom.ToString
+            strEndCode = mFrmプリント範囲.gudt項目Data(frmTemplate.C_年月日).mlngInitTo.ToString
 
             If (.txt年月日From.Visible = True And .txt年月日To.Visible = False) Or _
                (.txt年月日From.Visible = True And .txt年月日To.Visible = True And strStartCode = strEndCode) Then

@@ -99,7 +99,7 @@ Partial Class frmTemplate
         Me.lbl年月日２から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日２から.Location = New System.Drawing.Point(324, 608)
         Me.lbl年月日２から.Name = "lbl年月日２から"
-        Me.lbl年月日２から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月日２から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月日２から.TabIndex = 686
         Me.lbl年月日２から.Text = "～～"
         Me.lbl年月日２から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -218,7 +218,7 @@ Partial Class frmTemplate
         Me.lbl年月日から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日から.Location = New System.Drawing.Point(324, 556)
         Me.lbl年月日から.Name = "lbl年月日から"
-        Me.lbl年月日から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月日から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月日から.TabIndex = 680
         Me.lbl年月日から.Text = "～～"
         Me.lbl年月日から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -382,7 +382,7 @@ Partial Class frmTemplate
         Me.lbl季節から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl季節から.Location = New System.Drawing.Point(924, 464)
         Me.lbl季節から.Name = "lbl季節から"
-        Me.lbl季節から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl季節から.Size = New System.Drawing.Size(30, 28)
         Me.lbl季節から.TabIndex = 669
         Me.lbl季節から.Text = "～～"
         Me.lbl季節から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -545,7 +545,7 @@ Partial Class frmTemplate
         Me.lblサイズから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblサイズから.Location = New System.Drawing.Point(324, 500)
         Me.lblサイズから.Name = "lblサイズから"
-        Me.lblサイズから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblサイズから.Size = New System.Drawing.Size(30, 28)
         Me.lblサイズから.TabIndex = 660
         Me.lblサイズから.Text = "～～"
         Me.lblサイズから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -708,7 +708,7 @@ Partial Class frmTemplate
         Me.lblカラーから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblカラーから.Location = New System.Drawing.Point(324, 464)
         Me.lblカラーから.Name = "lblカラーから"
-        Me.lblカラーから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblカラーから.Size = New System.Drawing.Size(30, 28)
         Me.lblカラーから.TabIndex = 651
         Me.lblカラーから.Text = "～～"
         Me.lblカラーから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -870,7 +870,7 @@ Partial Class frmTemplate
         Me.lbl品番から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl品番から.Location = New System.Drawing.Point(324, 408)
         Me.lbl品番から.Name = "lbl品番から"
-        Me.lbl品番から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl品番から.Size = New System.Drawing.Size(30, 28)
         Me.lbl品番から.TabIndex = 642
         Me.lbl品番から.Text = "～～"
         Me.lbl品番から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

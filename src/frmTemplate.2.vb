@@ -41,7 +41,7 @@ Partial Public Class frmTemplate
             ' Some cases leave with Continue For when mintFlag is 0. Others only skip the layout
             ' block, and their tab checks still run afterwards.
             Select Case i
-                Case 1  '店舗from
+                Case C_店舗  '店舗from
                     ' mintFlag 0 hides the item. Continue For skips both the layout and the
                     ' first/last tab tracking, so the store controls keep their current state.
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
@@ -93,9 +93,9 @@ Partial Public Class frmTemplate
                     ' Name and note labels sit 28 units below the input row. The note label shares
                     ' the From name label's left edge, so the two overlap. The note-flag branches
                     ' show only one of them.
-                    Me.lbl店舗NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl店舗NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl店舗Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl店舗NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl店舗NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl店舗Note.Top = gudt項目Data(i).mintPosY + C_Top_A
 
                     Me.lbl店舗NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl店舗NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
@@ -154,7 +154,7 @@ Partial Public Class frmTemplate
                             ' Setting mintToTxtFlag to 0 in the shared entry keeps the To box out
                             ' of the To-side tab checks below. The From box is already out,
                             ' because those checks need mintFlag 1 and the store being open for
-                            ' input. Anything that reads gudt項目Data(1) after this method sees the
+                            ' input. Anything that reads gudt項目Data(C_店舗) after this method sees the
                             ' item as From-only.
                             gudt項目Data(i).mintToTxtFlag = 0
                             Call Sub画面項目セット店舗_Sub()
@@ -225,7 +225,7 @@ Partial Public Class frmTemplate
 
                 ' Year-month row. mintFlag 0 skips only the layout block. The tab checks after it
                 ' still run.
-                Case 2  '日付(年月)
+                Case C_年月  '日付(年月)
                     If gudt項目Data(i).mintFlag <> 0 Then
                         lbl年月.Text = gudt項目Data(i).mstrName
                         Me.txt年月From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -255,9 +255,9 @@ Partial Public Class frmTemplate
                         Me.txt年月To.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.cbo年月To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                        Me.lbl年月NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl年月NmTo.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl年月Note.Top = gudt項目Data(i).mintPosY + 28
+                        Me.lbl年月NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl年月NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl年月Note.Top = gudt項目Data(i).mintPosY + C_Top_A
 
                         Me.lbl年月NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                         Me.lbl年月NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
@@ -349,7 +349,7 @@ Partial Public Class frmTemplate
 
                 ' Full-date row. mintFlag 0 skips only the layout block, and the tab checks below
                 ' still run.
-                Case 3  '日付
+                Case C_日付  '日付
                     If gudt項目Data(i).mintFlag <> 0 Then
 
                         Me.lbl日付.Text = gudt項目Data(i).mstrName
@@ -380,9 +380,9 @@ Partial Public Class frmTemplate
                         Me.txt日付To.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.cbo日付To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                        Me.lbl日付NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl日付NmTo.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl日付Note.Top = gudt項目Data(i).mintPosY + 28
+                        Me.lbl日付NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl日付NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl日付Note.Top = gudt項目Data(i).mintPosY + C_Top_A
 
                         Me.lbl日付NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                         Me.lbl日付NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
@@ -466,7 +466,7 @@ Partial Public Class frmTemplate
 
                 ' Category row. Layout runs for any nonzero mintFlag. Only mintFlag 1 feeds the
                 ' From box into the tab tracking.
-                Case 4  '大分類
+                Case C_大分  '大分類
                     If gudt項目Data(i).mintFlag <> 0 Then
 
                         'Selectのテキスト取得
@@ -499,9 +499,9 @@ Partial Public Class frmTemplate
                         Me.txt大分類To.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.cbo大分類To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                        Me.lbl大分類NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl大分類NmTo.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl大分類Note.Top = gudt項目Data(i).mintPosY + 28
+                        Me.lbl大分類NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl大分類NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl大分類Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                         Me.lbl大分類NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                         Me.lbl大分類NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.lbl大分類Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -578,7 +578,7 @@ Partial Public Class frmTemplate
 
                 ' Same rules as entry 4: a nonzero mintFlag lays out the row, and only mintFlag 1
                 ' makes the From box a tab target.
-                Case 5  '分類
+                Case C_分類  '分類
                     '1は必須、0は非表示、それ以外は任意
                     If gudt項目Data(i).mintFlag <> 0 Then
 
@@ -612,9 +612,9 @@ Partial Public Class frmTemplate
                         Me.txt分類To.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.cbo分類To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                        Me.lbl分類NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl分類NmTo.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl分類Note.Top = gudt項目Data(i).mintPosY + 28
+                        Me.lbl分類NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl分類NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl分類Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                         Me.lbl分類NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                         Me.lbl分類NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.lbl分類Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -687,7 +687,7 @@ Partial Public Class frmTemplate
                 ' Department row. Only the caption is always shown. The input boxes are switched
                 ' on only for mintFlag 1. Any other nonzero flag leaves the boxes as they are, and
                 ' Sub画面項目セット部門_Sub handles the row.
-                Case 6  '部門
+                Case C_部門  '部門
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
 
                     'Selectのテキスト取得
@@ -725,9 +725,9 @@ Partial Public Class frmTemplate
                     Me.cbo部門To.Left = gudt項目Data(i).mintPosX + C_Left_E
                     Me.txt部門Free.Left = gudt項目Data(i).mintPosX + C_Left_A
 
-                    Me.lbl部門NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl部門NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl部門Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl部門NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl部門NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl部門Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl部門NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl部門NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl部門Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -808,7 +808,7 @@ Partial Public Class frmTemplate
                 ' Supplier row. It follows the department rules: only the caption is always shown,
                 ' mintFlag 1 shows the boxes, and any other nonzero flag goes to
                 ' Sub画面項目セット仕入先_Sub.
-                Case 7  '仕入先
+                Case C_仕入先  '仕入先
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
 
                     'Selectのテキスト取得
@@ -847,9 +847,9 @@ Partial Public Class frmTemplate
                     Me.txt仕入先To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo仕入先To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl仕入先NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl仕入先NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl仕入先Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl仕入先NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl仕入先NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl仕入先Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl仕入先NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl仕入先NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl仕入先Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -925,7 +925,7 @@ Partial Public Class frmTemplate
 
                 ' Maker row. It follows the department rules, with its own Free box and
                 ' Sub画面項目セットメーカー_Sub for flags other than 0 and 1.
-                Case 8  'メーカー
+                Case C_メーカー  'メーカー
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
 
                     'Selectのテキスト取得
@@ -961,9 +961,9 @@ Partial Public Class frmTemplate
                     Me.txtメーカーTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cboメーカーTo.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lblメーカーNmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblメーカーNmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblメーカーNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblメーカーNmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblメーカーNmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblメーカーNote.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lblメーカーNmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lblメーカーNmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lblメーカーNote.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1037,7 +1037,7 @@ Partial Public Class frmTemplate
 
                 ' Product row. Layout runs for any nonzero mintFlag. Only mintFlag 1 feeds the
                 ' From box into the tab tracking.
-                Case 9  '商品
+                Case C_商品  '商品
                     If gudt項目Data(i).mintFlag <> 0 Then
                         lbl商品.Text = gudt項目Data(i).mstrName
                         Me.txt商品From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1066,9 +1066,9 @@ Partial Public Class frmTemplate
                         Me.txt商品To.Left = gudt項目Data(i).mintPosX + C_Left_D
                         Me.cbo商品To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                        Me.lbl商品NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl商品NmTo.Top = gudt項目Data(i).mintPosY + 28
-                        Me.lbl商品Note.Top = gudt項目Data(i).mintPosY + 28
+                        Me.lbl商品NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl商品NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                        Me.lbl商品Note.Top = gudt項目Data(i).mintPosY + C_Top_A
 
                         Me.lbl商品NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                         Me.lbl商品NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
@@ -1139,7 +1139,7 @@ Partial Public Class frmTemplate
 
                 ' Customer row. mintFlag 0 skips the row entirely, including the tab checks. Any
                 ' other value lays it out.
-                Case 10 '得意先
+                Case C_得意先 '得意先
                     '1は必須、0は非表示、それ以外は任意
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
 
@@ -1171,9 +1171,9 @@ Partial Public Class frmTemplate
                     Me.txt得意先To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo得意先to.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl得意先NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl得意先NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl得意先Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl得意先NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl得意先NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl得意先Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl得意先NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl得意先NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl得意先Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1245,7 +1245,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Staff row. mintFlag 0 skips it entirely, including the tab checks.
-                Case 11 '担当者
+                Case C_担当者 '担当者
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl担当者.Text = gudt項目Data(i).mstrName
                     Me.txt担当者From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1274,9 +1274,9 @@ Partial Public Class frmTemplate
                     Me.txt担当者To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo担当者To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl担当者NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl担当者NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl担当者Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl担当者NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl担当者NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl担当者Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl担当者NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl担当者NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl担当者Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1343,7 +1343,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Class row, under the same rules as the staff row.
-                Case 12 'クラス
+                Case C_クラス 'クラス
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lblクラス.Text = gudt項目Data(i).mstrName
                     Me.txtクラスFrom.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1374,9 +1374,9 @@ Partial Public Class frmTemplate
                     Me.txtクラスTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cboクラスTo.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lblクラスNmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblクラスNmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblクラスNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblクラスNmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblクラスNmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblクラスNote.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lblクラスNmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lblクラスNmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lblクラスNote.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1441,7 +1441,7 @@ Partial Public Class frmTemplate
                     End If
                 ' This row has no combos and no name labels. Only the caption, the two boxes, the
                 ' から label and the note are placed.
-                Case 13 '委託(ラジオボタン)
+                Case C_委託 '委託(ラジオボタン)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl委託.Text = gudt項目Data(i).mstrName
                     Me.txt委託From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1468,7 +1468,7 @@ Partial Public Class frmTemplate
                     Me.lbl委託から.Left = gudt項目Data(i).mintPosX + C_Left_C
                     Me.txt委託To.Left = gudt項目Data(i).mintPosX + C_Left_D
 
-                    Me.lbl委託Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl委託Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl委託Note.Left = gudt項目Data(i).mintPosX + C_Left_A
 
                     Me.lbl委託Note.Text = ""
@@ -1527,7 +1527,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Report row, laid out like entry 13 with no combos and no name labels.
-                Case 14 'レポート
+                Case C_レポート 'レポート
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lblレポート.Text = gudt項目Data(i).mstrName
                     Me.txtレポートFrom.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1554,7 +1554,7 @@ Partial Public Class frmTemplate
                     Me.lblレポートから.Left = gudt項目Data(i).mintPosX + C_Left_C
                     Me.txtレポートTo.Left = gudt項目Data(i).mintPosX + C_Left_D
 
-                    Me.lblレポートNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblレポートNote.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lblレポートNote.Left = gudt項目Data(i).mintPosX + C_Left_A
 
                     Me.lblレポートNote.Text = ""
@@ -1612,7 +1612,7 @@ Partial Public Class frmTemplate
 
                 ' Register row. mintFlag 0 skips it entirely, and any other value lays it out with
                 ' both combos.
-                Case 15 'レジ
+                Case C_レジ 'レジ
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lblレジ.Text = gudt項目Data(i).mstrName
                     Me.txtレジFrom.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1643,9 +1643,9 @@ Partial Public Class frmTemplate
                     Me.txtレジTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cboレジTo.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lblレジNmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblレジNmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblレジNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblレジNmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblレジNmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblレジNote.Top = gudt項目Data(i).mintPosY + C_Top_A
 
                     Me.lblレジNmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lblレジNmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
@@ -1716,7 +1716,7 @@ Partial Public Class frmTemplate
                 ' The part-number range is filled as text, not as a number. From starts empty and
                 ' To starts as a fixed run of 'z' characters. mlngInitFrom and mlngInitTo are not
                 ' read for this item.
-                Case 16 '品番
+                Case C_品番 '品番
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl品番.Text = gudt項目Data(i).mstrName
 
@@ -1747,9 +1747,9 @@ Partial Public Class frmTemplate
                     Me.txt品番To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo品番To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl品番NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl品番NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl品番Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl品番NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl品番NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl品番Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl品番NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl品番NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl品番Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1820,7 +1820,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Colour row. mintFlag 0 skips it entirely, and any other value lays it out.
-                Case 17 'カラー
+                Case C_カラー 'カラー
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lblカラー.Text = gudt項目Data(i).mstrName
                     Me.txtカラーFrom.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1851,9 +1851,9 @@ Partial Public Class frmTemplate
                     Me.txtカラーTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cboカラーTo.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lblカラーNmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblカラーNmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblカラーNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblカラーNmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblカラーNmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblカラーNote.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lblカラーNmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lblカラーNmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lblカラーNote.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -1918,7 +1918,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Size row, under the same rules as the colour row.
-                Case 18 'サイズ
+                Case C_サイズ 'サイズ
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lblサイズ.Text = gudt項目Data(i).mstrName
                     Me.txtサイズFrom.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -1949,9 +1949,9 @@ Partial Public Class frmTemplate
                     Me.txtサイズTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cboサイズTo.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lblサイズNmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblサイズNmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lblサイズNote.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lblサイズNmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblサイズNmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lblサイズNote.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lblサイズNmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lblサイズNmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lblサイズNote.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2017,7 +2017,7 @@ Partial Public Class frmTemplate
 
                 ' Season row. It follows the department rules: only the caption is always shown,
                 ' and flags other than 0 and 1 go to Sub画面項目セット季節_Sub.
-                Case 19 '季節
+                Case C_季節 '季節
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl季節.Text = gudt項目Data(i).mstrName
 
@@ -2051,9 +2051,9 @@ Partial Public Class frmTemplate
                     Me.txt季節To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo季節To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl季節NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl季節NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl季節note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl季節NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl季節NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl季節note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl季節NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl季節NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl季節note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2130,7 +2130,7 @@ Partial Public Class frmTemplate
 
                 ' Full-date row for the 年月日 controls. mintFlag 0 skips it entirely, including the
                 ' tab checks.
-                Case 20 '日付(年月日)
+                Case C_年月日 '日付(年月日)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl年月日.Text = gudt項目Data(i).mstrName
                     Me.txt年月日From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -2159,9 +2159,9 @@ Partial Public Class frmTemplate
                     Me.txt年月日To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo年月日To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl年月日NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl年月日NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl年月日NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl年月日NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl年月日note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2237,7 +2237,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Entry 21 drives the 年月日２ controls under the same rules as entry 20.
-                Case 21 '日付(年月日)
+                Case C_年月日２ '日付(年月日)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl年月日２.Text = gudt項目Data(i).mstrName
                     Me.txt年月日２From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -2266,9 +2266,9 @@ Partial Public Class frmTemplate
                     Me.txt年月日２To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo年月日２To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl年月日２NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日２NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日２Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl年月日２NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日２NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日２Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl年月日２NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl年月日２NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl年月日２Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2338,7 +2338,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Entry 22 drives the 年月日３ controls under the same rules as entry 20.
-                Case 22 '日付(年月日)
+                Case C_年月日３ '日付(年月日)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl年月日３.Text = gudt項目Data(i).mstrName
                     Me.txt年月日３From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -2367,9 +2367,9 @@ Partial Public Class frmTemplate
                     Me.txt年月日３To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo年月日３To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl年月日３NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日３NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日３Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl年月日３NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日３NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日３Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl年月日３NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl年月日３NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl年月日３Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2436,7 +2436,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Entry 23 drives the 年月日４ controls under the same rules as entry 20.
-                Case 23 '日付(年月日)
+                Case C_年月日４ '日付(年月日)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl年月日４.Text = gudt項目Data(i).mstrName
                     Me.txt年月日４From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -2465,9 +2465,9 @@ Partial Public Class frmTemplate
                     Me.txt年月日４To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo年月日４To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl年月日４NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日４NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日４Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl年月日４NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日４NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日４Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl年月日４NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl年月日４NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl年月日４Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2536,7 +2536,7 @@ Partial Public Class frmTemplate
                     End If
 
                 ' Entry 24 drives the 年月日５ controls under the same rules as entry 20.
-                Case 24 '日付(年月日)
+                Case C_年月日５ '日付(年月日)
                     If gudt項目Data(i).mintFlag = 0 Then Continue For
                     lbl年月日５.Text = gudt項目Data(i).mstrName
                     Me.txt年月日５From.TabIndex = gudt項目Data(i).mintIndex * 2 - 1
@@ -2565,9 +2565,9 @@ Partial Public Class frmTemplate
                     Me.txt年月日５To.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.cbo年月日５To.Left = gudt項目Data(i).mintPosX + C_Left_E
 
-                    Me.lbl年月日５NmFrom.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日５NmTo.Top = gudt項目Data(i).mintPosY + 28
-                    Me.lbl年月日５Note.Top = gudt項目Data(i).mintPosY + 28
+                    Me.lbl年月日５NmFrom.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日５NmTo.Top = gudt項目Data(i).mintPosY + C_Top_A
+                    Me.lbl年月日５Note.Top = gudt項目Data(i).mintPosY + C_Top_A
                     Me.lbl年月日５NmFrom.Left = gudt項目Data(i).mintPosX + C_Left_A
                     Me.lbl年月日５NmTo.Left = gudt項目Data(i).mintPosX + C_Left_D
                     Me.lbl年月日５Note.Left = gudt項目Data(i).mintPosX + C_Left_A
@@ -2642,7 +2642,7 @@ Partial Public Class frmTemplate
         Dim intCount As Integer
         ' The checkbox groups are tied to entries 1 and 2. Entry 0 of the checkbox array is not
         ' read here.
-        intCount = 1
+        intCount = C_チェック1
 
         ' The group is shown and filled only when mintFlag is exactly 1. Any other value leaves
         ' its contents untouched, but the group is still sized below.
@@ -2721,7 +2721,7 @@ Partial Public Class frmTemplate
 
 
         '------------------------------------------------------------2段目
-        intCount = 2
+        intCount = C_チェック2
 
         ' Second checkbox group, under the same rules as the first: filled only for mintFlag 1 and
         ' sized either way.
@@ -2793,7 +2793,7 @@ Partial Public Class frmTemplate
                      gudtチェックボックス項目Data(intCount).mintSizeWidth, gudtチェックボックス項目Data(intCount).mintSizeHeight)
 
         '=====================================================================================
-        intCount = 1
+        intCount = C_ラジオ1
         ' The radio groups follow the checkbox rules: filled only for mintFlag 1, each button
         ' shown by its own flag.
         If gudtラジオボックス項目Data(intCount).mintFlag = 1 Then
@@ -2867,7 +2867,7 @@ Partial Public Class frmTemplate
                      gudtラジオボックス項目Data(intCount).mintSizeWidth, gudtラジオボックス項目Data(intCount).mintSizeHeight)
         '2
 
-        intCount = 2
+        intCount = C_ラジオ2
         ' The second radio group is always read, so radio entry 2 must exist.
         If gudtラジオボックス項目Data(intCount).mintFlag = 1 Then
             gbox_rbn_2.Visible = True
@@ -2945,7 +2945,7 @@ Partial Public Class frmTemplate
 
             ' The third radio group is read only when the array has exactly four entries, 0 to 3.
             ' An array of any other length leaves gbox_rbn_3 untouched.
-            intCount = 3
+            intCount = C_ラジオ3
             ' The third group is filled only for mintFlag 1, like the others.
             If gudtラジオボックス項目Data(intCount).mintFlag = 1 Then
                 gbox_rbn_3.Visible = True

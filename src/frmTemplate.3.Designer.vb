@@ -133,7 +133,7 @@ Partial Class frmTemplate
         Me.lblレジから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblレジから.Location = New System.Drawing.Point(924, 416)
         Me.lblレジから.Name = "lblレジから"
-        Me.lblレジから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblレジから.Size = New System.Drawing.Size(30, 28)
         Me.lblレジから.TabIndex = 633
         Me.lblレジから.Text = "～～"
         Me.lblレジから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -235,7 +235,7 @@ Partial Class frmTemplate
         Me.lblレポートから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblレポートから.Location = New System.Drawing.Point(924, 372)
         Me.lblレポートから.Name = "lblレポートから"
-        Me.lblレポートから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblレポートから.Size = New System.Drawing.Size(30, 28)
         Me.lblレポートから.TabIndex = 628
         Me.lblレポートから.Text = "～～"
         Me.lblレポートから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -351,7 +351,7 @@ Partial Class frmTemplate
         Me.lbl委託から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl委託から.Location = New System.Drawing.Point(924, 268)
         Me.lbl委託から.Name = "lbl委託から"
-        Me.lbl委託から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl委託から.Size = New System.Drawing.Size(30, 28)
         Me.lbl委託から.TabIndex = 622
         Me.lbl委託から.Text = "～～"
         Me.lbl委託から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -468,7 +468,7 @@ Partial Class frmTemplate
         Me.lblクラスから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblクラスから.Location = New System.Drawing.Point(924, 320)
         Me.lblクラスから.Name = "lblクラスから"
-        Me.lblクラスから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblクラスから.Size = New System.Drawing.Size(30, 28)
         Me.lblクラスから.TabIndex = 616
         Me.lblクラスから.Text = "～～"
         Me.lblクラスから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -603,7 +603,7 @@ Partial Class frmTemplate
         Me.lbl担当者から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl担当者から.Location = New System.Drawing.Point(924, 220)
         Me.lbl担当者から.Name = "lbl担当者から"
-        Me.lbl担当者から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl担当者から.Size = New System.Drawing.Size(30, 28)
         Me.lbl担当者から.TabIndex = 607
         Me.lbl担当者から.Text = "～～"
         Me.lbl担当者から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -778,7 +778,7 @@ Partial Class frmTemplate
         Me.lbl得意先から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl得意先から.Location = New System.Drawing.Point(924, 172)
         Me.lbl得意先から.Name = "lbl得意先から"
-        Me.lbl得意先から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl得意先から.Size = New System.Drawing.Size(30, 28)
         Me.lbl得意先から.TabIndex = 600
         Me.lbl得意先から.Text = "～～"
         Me.lbl得意先から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

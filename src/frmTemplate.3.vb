@@ -8,7 +8,7 @@ Partial Public Class frmTemplate
     Private Sub Sub画面項目セット店舗_Sub()
         ' Index 1 is the store item, the same index sub画面初期化 reads for store defaults.
         Dim lngCnt As Integer
-        lngCnt = 1
+        lngCnt = C_店舗
 
         ' Only flags 10 and 11 switch the store to a single name label at the configured position;
         ' other flags keep the From/To inputs.
@@ -22,7 +22,7 @@ Partial Public Class frmTemplate
             lbl店舗NmFrom.Top = gudt項目Data(lngCnt).mintPosY
             lbl店舗NmFrom.Left = gudt項目Data(lngCnt).mintPosX + C_Left_A
             lbl店舗NmFrom.Width = 438
-            lbl店舗NmFrom.Height = C_カラー名称T
+            lbl店舗NmFrom.Height = 50
             lbl店舗NmFrom.TextAlign = ContentAlignment.TopLeft
             lbl店舗NmFrom.Visible = True
 
@@ -35,7 +35,7 @@ Partial Public Class frmTemplate
     ''' </summary>
     Private Sub Sub画面項目セット部門_Sub()
         Dim lngCnt As Integer
-        lngCnt = 6
+        lngCnt = C_部門
 
         txt部門From.Visible = False
         cbo部門From.Visible = False
@@ -45,7 +45,7 @@ Partial Public Class frmTemplate
         lbl部門NmFrom.Top = gudt項目Data(lngCnt).mintPosY
         lbl部門NmFrom.Left = gudt項目Data(lngCnt).mintPosX + C_Left_A
         lbl部門NmFrom.Width = 438
-        lbl部門NmFrom.Height = C_カラー名称T
+        lbl部門NmFrom.Height = 50
         lbl部門NmFrom.TextAlign = ContentAlignment.TopLeft
         lbl部門NmFrom.Visible = True
 
@@ -59,7 +59,7 @@ Partial Public Class frmTemplate
 
     Private Sub Sub画面項目セット仕入先_Sub()
         Dim lngCnt As Integer
-        lngCnt = 7
+        lngCnt = C_仕入先
 
         txt仕入先From.Visible = False
         cbo仕入先from.Visible = False
@@ -69,7 +69,7 @@ Partial Public Class frmTemplate
         lbl仕入先NmFrom.Top = gudt項目Data(lngCnt).mintPosY
         lbl仕入先NmFrom.Left = gudt項目Data(lngCnt).mintPosX + C_Left_A
         lbl仕入先NmFrom.Width = 438
-        lbl仕入先NmFrom.Height = C_カラー名称T
+        lbl仕入先NmFrom.Height = 50
         lbl仕入先NmFrom.TextAlign = ContentAlignment.TopLeft
         lbl仕入先NmFrom.Visible = True
 
@@ -80,7 +80,7 @@ Partial Public Class frmTemplate
 
     Private Sub Sub画面項目セットメーカー_Sub()
         Dim lngCnt As Integer
-        lngCnt = 8
+        lngCnt = C_メーカー
 
         txtメーカーFrom.Visible = False
         cboメーカーFrom.Visible = False
@@ -90,7 +90,7 @@ Partial Public Class frmTemplate
         lblメーカーNmFrom.Top = gudt項目Data(lngCnt).mintPosY
         lblメーカーNmFrom.Left = gudt項目Data(lngCnt).mintPosX + C_Left_A
         lblメーカーNmFrom.Width = 438
-        lblメーカーNmFrom.Height = C_カラー名称T
+        lblメーカーNmFrom.Height = 50
         lblメーカーNmFrom.TextAlign = ContentAlignment.TopLeft
         lblメーカーNmFrom.Visible = True
 
@@ -101,7 +101,7 @@ Partial Public Class frmTemplate
 
     Private Sub Sub画面項目セット季節_Sub()
         Dim lngCnt As Integer
-        lngCnt = 19
+        lngCnt = C_季節
 
         txt季節From.Visible = False
         cbo季節From.Visible = False
@@ -111,7 +111,7 @@ Partial Public Class frmTemplate
         lbl季節NmFrom.Top = gudt項目Data(lngCnt).mintPosY
         lbl季節NmFrom.Left = gudt項目Data(lngCnt).mintPosX + C_Left_A
         lbl季節NmFrom.Width = 438
-        lbl季節NmFrom.Height = C_カラー名称T
+        lbl季節NmFrom.Height = 50
         lbl季節NmFrom.TextAlign = ContentAlignment.TopLeft
         lbl季節NmFrom.Visible = True
 
@@ -122,16 +122,16 @@ Partial Public Class frmTemplate
     '<<<追加箇所>>> END
     Public Sub sub画面初期化(Optional ByVal blnShown As Boolean = False)
         '店舗コード
-        If gudt項目Data(1).mintFlag > 0 Then
+        If gudt項目Data(C_店舗).mintFlag > 0 Then
 
             '指定会社CD
             If mintIni処理店舗 = 99999 Then
                 ' A processing store of 99999 uses the configured range, and only for flags 1, 10
                 ' and 11; any other store fixes both From and To to that store.
-                If (gudt項目Data(1).mintFlag = 1 Or gudt項目Data(1).mintFlag = 10 Or gudt項目Data(1).mintFlag = 11) Then '特殊<-追加 2012.01.31
+                If (gudt項目Data(C_店舗).mintFlag = 1 Or gudt項目Data(C_店舗).mintFlag = 10 Or gudt項目Data(C_店舗).mintFlag = 11) Then '特殊<-追加 2012.01.31
 
-                    txt店舗From.Text = gudt項目Data(1).mlngInitFrom
-                    txt店舗To.Text = gudt項目Data(1).mlngInitTo
+                    txt店舗From.Text = gudt項目Data(C_店舗).mlngInitFrom
+                    txt店舗To.Text = gudt項目Data(C_店舗).mlngInitTo
                     '店舗名称
                     lbl店舗NmFrom.Text = fncGetNM_MyTable(gdtbTenpo, CInt(txt店舗From.Text))
                     lbl店舗NmTo.Text = fncGetNM_MyTable(gdtbTenpo, CInt(txt店舗To.Text))
@@ -148,20 +148,20 @@ Partial Public Class frmTemplate
             chk1_2.Checked = True
         End If
         '年月
-        If CInt(gudt項目Data(2).mlngInitFrom) = 0 Then
+        If CInt(gudt項目Data(C_年月).mlngInitFrom) = 0 Then
             ' "/" is floating division, e.g. 20120131 / 100 = 201201.31, which the format rounds
             ' to "2012/01"; the day fraction is at most .31, so it never rounds into the next
             ' month.
             txt年月From.Text = Format(gintSTART_Date / 100, "0000/00")
         Else
-            txt年月From.Text = Format(CInt(gudt項目Data(2).mlngInitFrom), "0000/00")
+            txt年月From.Text = Format(CInt(gudt項目Data(C_年月).mlngInitFrom), "0000/00")
         End If
 
         ' A configured To of 999999 falls back to the start month, the same as a From of 0.
-        If CInt(gudt項目Data(2).mlngInitTo) = 999999 Then
+        If CInt(gudt項目Data(C_年月).mlngInitTo) = 999999 Then
             txt年月To.Text = Format(gintSTART_Date / 100, "0000/00")
         Else
-            txt年月To.Text = Format(CInt(gudt項目Data(2).mlngInitTo), "0000/00")
+            txt年月To.Text = Format(CInt(gudt項目Data(C_年月).mlngInitTo), "0000/00")
         End If
 
         ' These are assigned before subSYyyyMm_To_SDate and subEYyyyMm_To_EDate run.
@@ -169,26 +169,26 @@ Partial Public Class frmTemplate
         gobj日付管理.mint期首 = gudtSystmInfo.mintHAJIME
         gobj日付管理.mint締日 = gudtSystmInfo.mintSIME
 
-        If gudt項目Data(2).mintFlag = 1 Then
+        If gudt項目Data(C_年月).mintFlag = 1 Then
             Call subSYyyyMm_To_SDate()
             ' The From month is copied into To before the end date is derived, so the end date
             ' follows the copied month.
-            If gudt項目Data(2).mintToTxtFlag = 0 Then
+            If gudt項目Data(C_年月).mintToTxtFlag = 0 Then
                 txt年月To.Text = txt年月From.Text
             End If
             Call subEYyyyMm_To_EDate()
         Else
-            If CInt(gudt項目Data(3).mlngInitFrom) = 0 Then
+            If CInt(gudt項目Data(C_日付).mlngInitFrom) = 0 Then
                 txt日付From.Text = Format(gintSTART_Date, "0000/00/00")
             Else
-                txt日付From.Text = Format(CInt(gudt項目Data(3).mlngInitFrom), "0000/00/00")
+                txt日付From.Text = Format(CInt(gudt項目Data(C_日付).mlngInitFrom), "0000/00/00")
             End If
             ' A configured To of 99999999 falls back to the start date, e.g. 20120131 is shown as
             ' "2012/01/31".
-            If CInt(gudt項目Data(3).mlngInitTo) = 99999999 Then
+            If CInt(gudt項目Data(C_日付).mlngInitTo) = 99999999 Then
                 txt日付To.Text = Format(gintSTART_Date, "0000/00/00")
             Else
-                txt日付To.Text = Format(CInt(gudt項目Data(3).mlngInitTo), "0000/00/00")
+                txt日付To.Text = Format(CInt(gudt項目Data(C_日付).mlngInitTo), "0000/00/00")
             End If
         End If
         '起動時のみ下記実行
@@ -199,133 +199,133 @@ Partial Public Class frmTemplate
         End If
 
         '大分類
-        txt大分類From.Text = gudt項目Data(4).mlngInitFrom
-        txt大分類To.Text = gudt項目Data(4).mlngInitTo
+        txt大分類From.Text = gudt項目Data(C_大分).mlngInitFrom
+        txt大分類To.Text = gudt項目Data(C_大分).mlngInitTo
         '分類
-        txt分類From.Text = gudt項目Data(5).mlngInitFrom
-        txt分類To.Text = gudt項目Data(5).mlngInitTo
+        txt分類From.Text = gudt項目Data(C_分類).mlngInitFrom
+        txt分類To.Text = gudt項目Data(C_分類).mlngInitTo
         '部門
-        txt部門From.Text = gudt項目Data(6).mlngInitFrom
-        txt部門To.Text = gudt項目Data(6).mlngInitTo
+        txt部門From.Text = gudt項目Data(C_部門).mlngInitFrom
+        txt部門To.Text = gudt項目Data(C_部門).mlngInitTo
         '仕入先
-        txt仕入先From.Text = gudt項目Data(7).mlngInitFrom
-        txt仕入先To.Text = gudt項目Data(7).mlngInitTo
+        txt仕入先From.Text = gudt項目Data(C_仕入先).mlngInitFrom
+        txt仕入先To.Text = gudt項目Data(C_仕入先).mlngInitTo
         'メーカー
-        txtメーカーFrom.Text = gudt項目Data(8).mlngInitFrom
-        txtメーカーTo.Text = gudt項目Data(8).mlngInitTo
+        txtメーカーFrom.Text = gudt項目Data(C_メーカー).mlngInitFrom
+        txtメーカーTo.Text = gudt項目Data(C_メーカー).mlngInitTo
         '商品CD
-        txt商品From.Text = gudt項目Data(9).mlngInitFrom
-        txt商品To.Text = gudt項目Data(9).mlngInitTo
+        txt商品From.Text = gudt項目Data(C_商品).mlngInitFrom
+        txt商品To.Text = gudt項目Data(C_商品).mlngInitTo
         '得意先CD
-        txt得意先From.Text = gudt項目Data(10).mlngInitFrom
-        txt得意先To.Text = gudt項目Data(10).mlngInitTo
+        txt得意先From.Text = gudt項目Data(C_得意先).mlngInitFrom
+        txt得意先To.Text = gudt項目Data(C_得意先).mlngInitTo
         '担当者
-        txt担当者From.Text = gudt項目Data(11).mlngInitFrom
-        txt担当者To.Text = gudt項目Data(11).mlngInitTo
+        txt担当者From.Text = gudt項目Data(C_担当者).mlngInitFrom
+        txt担当者To.Text = gudt項目Data(C_担当者).mlngInitTo
         'クラスCD
-        txtクラスFrom.Text = gudt項目Data(12).mlngInitFrom
-        txtクラスTo.Text = gudt項目Data(12).mlngInitTo
+        txtクラスFrom.Text = gudt項目Data(C_クラス).mlngInitFrom
+        txtクラスTo.Text = gudt項目Data(C_クラス).mlngInitTo
         '委託CD
-        txt委託From.Text = gudt項目Data(13).mlngInitFrom
-        txt委託To.Text = gudt項目Data(13).mlngInitTo
+        txt委託From.Text = gudt項目Data(C_委託).mlngInitFrom
+        txt委託To.Text = gudt項目Data(C_委託).mlngInitTo
 
         'レポート95CD  <---追加　2007/07/03
-        txtレポートFrom.Text = gudt項目Data(14).mlngInitFrom
-        txtレポートTo.Text = gudt項目Data(14).mlngInitTo
+        txtレポートFrom.Text = gudt項目Data(C_レポート).mlngInitFrom
+        txtレポートTo.Text = gudt項目Data(C_レポート).mlngInitTo
 
         'レジマスCD　　<---追加　2007/12/08
-        txtレジFrom.Text = gudt項目Data(15).mlngInitFrom
-        txtレジTo.Text = gudt項目Data(15).mlngInitTo
+        txtレジFrom.Text = gudt項目Data(C_レジ).mlngInitFrom
+        txtレジTo.Text = gudt項目Data(C_レジ).mlngInitTo
 
         '商品CD(文字コード)
-        txt品番From.Text = gudt項目Data(16).mstrInitFrom
-        txt品番to.Text = gudt項目Data(16).mstrInitTo
+        txt品番From.Text = gudt項目Data(C_品番).mstrInitFrom
+        txt品番to.Text = gudt項目Data(C_品番).mstrInitTo
 
         'カラーコード・サイズコード　<---ここから追加　2012.01.11
         'ｶﾗｰCD項目を復活
-        txtカラーFrom.Text = gudt項目Data(17).mlngInitFrom
-        txtカラーTo.Text = gudt項目Data(17).mlngInitTo
-        txtサイズFrom.Text = gudt項目Data(18).mlngInitFrom
-        txtサイズTo.Text = gudt項目Data(18).mlngInitTo
+        txtカラーFrom.Text = gudt項目Data(C_カラー).mlngInitFrom
+        txtカラーTo.Text = gudt項目Data(C_カラー).mlngInitTo
+        txtサイズFrom.Text = gudt項目Data(C_サイズ).mlngInitFrom
+        txtサイズTo.Text = gudt項目Data(C_サイズ).mlngInitTo
 
 
         '季節CD　<---ここから追加　2005/10/31
-        txt季節From.Text = gudt項目Data(19).mlngInitFrom
-        txt季節To.Text = gudt項目Data(19).mlngInitTo
+        txt季節From.Text = gudt項目Data(C_季節).mlngInitFrom
+        txt季節To.Text = gudt項目Data(C_季節).mlngInitTo
 
         '年月日T追加　<---追加　2006.03.03
         '日付
-        txt年月日From.Text = Format(CInt(gudt項目Data(20).mlngInitFrom), "0000/00/00")
+        txt年月日From.Text = Format(CInt(gudt項目Data(C_年月日).mlngInitFrom), "0000/00/00")
         ' A default of 0 is shown as "0000/00/00".
-        txt年月日To.Text = Format(CInt(gudt項目Data(20).mlngInitTo), "0000/00/00")
+        txt年月日To.Text = Format(CInt(gudt項目Data(C_年月日).mlngInitTo), "0000/00/00")
         '初期値を使用している商品CDが複数あるので
         '初期値がない場合の処理を追加
         If gudt項目Data.Length > 24 Then '配列数が0から始まるけど、項目数は1から始まっているので
-            txt年月日５From.Text = Format(CInt(gudt項目Data(24).mlngInitFrom), "0000/00/00")
-            txt年月日５To.Text = Format(CInt(gudt項目Data(24).mlngInitTo), "0000/00/00")
+            txt年月日５From.Text = Format(CInt(gudt項目Data(C_年月日５).mlngInitFrom), "0000/00/00")
+            txt年月日５To.Text = Format(CInt(gudt項目Data(C_年月日５).mlngInitTo), "0000/00/00")
         End If
 
         If gudt項目Data.Length > 21 Then
-            txt年月日２From.Text = Format(CInt(gudt項目Data(21).mlngInitFrom), "0000/00/00")
-            txt年月日２To.Text = Format(CInt(gudt項目Data(21).mlngInitTo), "0000/00/00")
+            txt年月日２From.Text = Format(CInt(gudt項目Data(C_年月日２).mlngInitFrom), "0000/00/00")
+            txt年月日２To.Text = Format(CInt(gudt項目Data(C_年月日２).mlngInitTo), "0000/00/00")
         End If
         If gudt項目Data.Length > 22 Then
-            txt年月日３From.Text = Format(CInt(gudt項目Data(22).mlngInitFrom), "0000/00/00")
-            txt年月日３To.Text = Format(CInt(gudt項目Data(22).mlngInitTo), "0000/00/00")
+            txt年月日３From.Text = Format(CInt(gudt項目Data(C_年月日３).mlngInitFrom), "0000/00/00")
+            txt年月日３To.Text = Format(CInt(gudt項目Data(C_年月日３).mlngInitTo), "0000/00/00")
         End If
         If gudt項目Data.Length > 23 Then
-            txt年月日４From.Text = Format(CInt(gudt項目Data(23).mlngInitFrom), "0000/00/00")
-            txt年月日４To.Text = Format(CInt(gudt項目Data(23).mlngInitTo), "0000/00/00")
+            txt年月日４From.Text = Format(CInt(gudt項目Data(C_年月日４).mlngInitFrom), "0000/00/00")
+            txt年月日４To.Text = Format(CInt(gudt項目Data(C_年月日４).mlngInitTo), "0000/00/00")
         End If
 
         '名称
         ' Flag = 0 .... 画面に表示しない
         ' Flag = 1 .... 画面に表示して、名称表示もする。
         '大分類名
-        If gudt項目Data(4).mintFlag = 1 Then
+        If gudt項目Data(C_大分).mintFlag = 1 Then
             lbl大分類NmFrom.Text = fncGetNM_MyTable(gdtbDbnri, CInt(txt大分類From.Text))
             lbl大分類NmTo.Text = fncGetNM_MyTable(gdtbDbnri, CInt(txt大分類To.Text))
         End If
         '分類名
-        If gudt項目Data(5).mintFlag = 1 Then
+        If gudt項目Data(C_分類).mintFlag = 1 Then
             lbl分類NmFrom.Text = fncGetNM_MyTable(gdtbBunri, CInt(txt分類From.Text))
             lbl分類NmTo.Text = fncGetNM_MyTable(gdtbBunri, CInt(txt分類To.Text))
         End If
         '部門
-        If gudt項目Data(6).mintFlag = 1 Then
+        If gudt項目Data(C_部門).mintFlag = 1 Then
             lbl部門NmFrom.Text = fncGetNM_MyTable(gdtbBumon, CInt(txt部門From.Text))
             lbl部門NmTo.Text = fncGetNM_MyTable(gdtbBumon, CInt(txt部門To.Text))
         End If
         '仕入先
-        If gudt項目Data(7).mintFlag = 1 Then
+        If gudt項目Data(C_仕入先).mintFlag = 1 Then
             lbl仕入先NmFrom.Text = fncGetNM_MyTable(gdtbSiire, CInt(txt仕入先From.Text))
             lbl仕入先NmTo.Text = fncGetNM_MyTable(gdtbSiire, CInt(txt仕入先To.Text))
         End If
         'メーカー
-        If gudt項目Data(8).mintFlag = 1 Then
+        If gudt項目Data(C_メーカー).mintFlag = 1 Then
             lblメーカーNmFrom.Text = fncGetNM_MyTable(gdtbMaker, CInt(txtメーカーFrom.Text))
             lblメーカーNmTo.Text = fncGetNM_MyTable(gdtbMaker, CInt(txtメーカーTo.Text))
         End If
         '得意先
-        If gudt項目Data(10).mintFlag = 1 Then
+        If gudt項目Data(C_得意先).mintFlag = 1 Then
             ' These codes are converted to Long, not Integer, so values above 2,147,483,647 do not
             ' overflow.
             lbl得意先NmFrom.Text = fncGetNM_MyTable(gdtbKmf, CType(txt得意先From.Text, Long))
             lbl得意先NmTo.Text = fncGetNM_MyTable(gdtbKmf, CType(txt得意先To.Text, Long))
         End If
         '担当者
-        If gudt項目Data(11).mintFlag = 1 Then
+        If gudt項目Data(C_担当者).mintFlag = 1 Then
             lbl担当者NmFrom.Text = fncGetNM_MyTable(gdtbTanto, CType(txt担当者From.Text, Long))
             lbl担当者NmTo.Text = fncGetNM_MyTable(gdtbTanto, CType(txt担当者To.Text, Long))
         End If
         'クラス
-        If gudt項目Data(12).mintFlag = 1 Then
+        If gudt項目Data(C_クラス).mintFlag = 1 Then
             lblクラスNmFrom.Text = fncGetNM_MyTable(gdtbClass, CType(txtクラスFrom.Text, Long))
             lblクラスNmTo.Text = fncGetNM_MyTable(gdtbClass, CType(txtクラスTo.Text, Long))
         End If
 
         'レジCD　<---追加　2007/12/08
-        If gudt項目Data(15).mintFlag = 1 Then
+        If gudt項目Data(C_レジ).mintFlag = 1 Then
             lblレジNmFrom.Text = fncGetNM_MyTable(gdtbRegmf, CType(txtレジFrom.Text, Long))
             lblレジNmTo.Text = fncGetNM_MyTable(gdtbRegmf, CType(txtレジTo.Text, Long))
         End If
@@ -337,16 +337,16 @@ Partial Public Class frmTemplate
         ' Runs after the numeric colour and size defaults above, so a flag of 1 on item 25 or 26
         ' replaces them with the text defaults.
         If gudt項目Data.Length > 25 Then
-            If gudt項目Data(25).mintFlag = 1 Then
-                txtカラーFrom.Text = gudt項目Data(25).mstrInitFrom
-                txtカラーTo.Text = gudt項目Data(25).mstrInitTo
+            If gudt項目Data(C_カラー名称).mintFlag = 1 Then
+                txtカラーFrom.Text = gudt項目Data(C_カラー名称).mstrInitFrom
+                txtカラーTo.Text = gudt項目Data(C_カラー名称).mstrInitTo
             End If
         End If
 
         If gudt項目Data.Length > 26 Then
-            If gudt項目Data(26).mintFlag = 1 Then
-                txtサイズFrom.Text = gudt項目Data(26).mstrInitFrom
-                txtサイズTo.Text = gudt項目Data(26).mstrInitTo
+            If gudt項目Data(C_サイズ名称).mintFlag = 1 Then
+                txtサイズFrom.Text = gudt項目Data(C_サイズ名称).mstrInitFrom
+                txtサイズTo.Text = gudt項目Data(C_サイズ名称).mstrInitTo
             End If
         End If
 
@@ -419,7 +419,7 @@ Partial Public Class frmTemplate
         ' item, e.g. Tag 1 or 2 gives item 1 and Tag 3 or 4 gives item 2.
         Dim lngCnt As Integer = (CInt(CType(sender, Control).Tag) + 1) \ 2
         CntFP.mcntFPstrMsg = gudt項目Data(lngCnt).mstrMemo1
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(enmControlPanel.prgBar)
 
     End Sub
 

@@ -106,7 +106,7 @@ Partial Class frmTemplate
         Me.lbl商品から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl商品から.Location = New System.Drawing.Point(924, 120)
         Me.lbl商品から.Name = "lbl商品から"
-        Me.lbl商品から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl商品から.Size = New System.Drawing.Size(30, 28)
         Me.lbl商品から.TabIndex = 593
         Me.lbl商品から.Text = "～～"
         Me.lbl商品から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -454,7 +454,7 @@ Partial Class frmTemplate
         Me.lbl部門から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl部門から.Location = New System.Drawing.Point(324, 263)
         Me.lbl部門から.Name = "lbl部門から"
-        Me.lbl部門から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl部門から.Size = New System.Drawing.Size(30, 28)
         Me.lbl部門から.TabIndex = 542
         Me.lbl部門から.Text = "～"
         Me.lbl部門から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -468,7 +468,7 @@ Partial Class frmTemplate
         Me.lbl分類から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl分類から.Location = New System.Drawing.Point(324, 215)
         Me.lbl分類から.Name = "lbl分類から"
-        Me.lbl分類から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl分類から.Size = New System.Drawing.Size(30, 28)
         Me.lbl分類から.TabIndex = 540
         Me.lbl分類から.Text = "～"
         Me.lbl分類から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -482,7 +482,7 @@ Partial Class frmTemplate
         Me.lbl大分類から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl大分類から.Location = New System.Drawing.Point(324, 166)
         Me.lbl大分類から.Name = "lbl大分類から"
-        Me.lbl大分類から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl大分類から.Size = New System.Drawing.Size(30, 28)
         Me.lbl大分類から.TabIndex = 539
         Me.lbl大分類から.Text = "～"
         Me.lbl大分類から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -496,7 +496,7 @@ Partial Class frmTemplate
         Me.lbl店舗から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl店舗から.Location = New System.Drawing.Point(324, 67)
         Me.lbl店舗から.Name = "lbl店舗から"
-        Me.lbl店舗から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl店舗から.Size = New System.Drawing.Size(30, 28)
         Me.lbl店舗から.TabIndex = 541
         Me.lbl店舗から.Text = "～～"
         Me.lbl店舗から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -39,13 +39,13 @@ Partial Public Class frmTemplate
         Dim lblNM As Label
         Dim lblTo As Label
         Dim txtTo As TextBox
-        Dim dtbx As DataTable
+        Dim dtbMaster As DataTable
         intMaster = 0
         intMasterSub = 0
         lblNM = Nothing
         lblTo = Nothing
         txtTo = Nothing
-        dtbx = Nothing
+        dtbMaster = Nothing
         ' Tags run in From/To pairs and integer division folds each pair onto one settings entry:
         ' Tag 5 gives 6\2 = 3 and Tag 6 gives 7\2 = 3. Every box passed here needs a numeric Tag,
         ' or CInt throws.
@@ -54,63 +54,63 @@ Partial Public Class frmTemplate
             Case "txt店舗From"
                 lblNM = lbl店舗NmFrom
                 intMaster = 3
-                dtbx = gdtbTenpo
+                dtbMaster = gdtbTenpo
                 lblTo = lbl店舗NmTo
                 txtTo = txt店舗To
             Case "txt店舗To"
                 lblNM = lbl店舗NmTo
                 intMaster = 3
-                dtbx = gdtbTenpo
+                dtbMaster = gdtbTenpo
             Case "txt部門From"
                 lblNM = lbl部門NmFrom
                 intMaster = 5
-                dtbx = gdtbBumon
+                dtbMaster = gdtbBumon
                 lblTo = lbl部門NmTo
                 txtTo = txt部門To
             Case "txt部門To"
                 lblNM = lbl部門NmTo
                 intMaster = 5
-                dtbx = gdtbBumon
+                dtbMaster = gdtbBumon
             Case "txt仕入先From"
                 lblNM = lbl仕入先NmFrom
                 intMaster = 8
-                dtbx = gdtbSiire
+                dtbMaster = gdtbSiire
                 lblTo = lbl仕入先NmTo
                 txtTo = txt仕入先To
             Case "txt仕入先To"
                 lblNM = lbl仕入先NmTo
                 intMaster = 8
-                dtbx = gdtbSiire
+                dtbMaster = gdtbSiire
             Case "txtメーカーFrom"
                 lblNM = lblメーカーNmFrom
                 intMaster = 9
-                dtbx = gdtbMaker
+                dtbMaster = gdtbMaker
                 lblTo = lblメーカーNmTo
                 txtTo = txtメーカーTo
             Case "txtメーカーTo"
                 lblNM = lblメーカーNmTo
                 intMaster = 9
-                dtbx = gdtbMaker
+                dtbMaster = gdtbMaker
             Case "txt得意先From"
                 lblNM = lbl得意先NmFrom
                 intMaster = 22
-                dtbx = gdtbKmf
+                dtbMaster = gdtbKmf
                 lblTo = lbl得意先NmTo
                 txtTo = txt得意先To
             Case "txt得意先To"
                 lblNM = lbl得意先NmTo
                 intMaster = 22
-                dtbx = gdtbKmf
+                dtbMaster = gdtbKmf
             Case "txtクラスFrom"
                 lblNM = lblクラスNmFrom
                 intMaster = 23
-                dtbx = gdtbClass
+                dtbMaster = gdtbClass
                 lblTo = lblクラスNmTo
                 txtTo = txtクラスTo
             Case "txtクラスTo"
                 lblNM = lblクラスNmTo
                 intMaster = 23
-                dtbx = gdtbClass
+                dtbMaster = gdtbClass
             Case "txtレポートFrom"
                 txtTo = txtレポートTo
             Case "txtレポートTo"
@@ -120,30 +120,30 @@ Partial Public Class frmTemplate
             Case "txt担当者From"
                 lblNM = lbl担当者NmFrom
                 intMaster = 14
-                dtbx = gdtbTanto
+                dtbMaster = gdtbTanto
                 lblTo = lbl担当者NmTo
                 txtTo = txt担当者To
             Case "txt担当者To"
                 lblNM = lbl担当者NmTo
                 intMaster = 14
-                dtbx = gdtbTanto
+                dtbMaster = gdtbTanto
             Case "txt品番From"
                 lblNM = lbl品番NmFrom
                 intMaster = 30
-                dtbx = gdtbHinban
+                dtbMaster = gdtbHinban
                 lblTo = lbl品番NmTo
                 txtTo = txt品番to
             Case "txt品番To"
                 lblNM = lbl品番NmTo
                 intMaster = 30
-                dtbx = gdtbHinban
+                dtbMaster = gdtbHinban
             Case "txtカラーFrom"
                 lblNM = lblカラーNmFrom
                 intMaster = 13
-                dtbx = gdtbColor
+                dtbMaster = gdtbColor
                 lblTo = lblカラーNmTo
                 txtTo = txtカラーTo
-                intMasterSub = gudt項目Data(17).mintHome
+                intMasterSub = gudt項目Data(C_カラー).mintHome
                 ' A configured value above 1300 keeps only its last two digits, e.g. 1317 Mod 100
                 ' = 17. Anything else falls back to the fixed sub-number for this master.
                 If intMasterSub > 1300 Then
@@ -154,8 +154,8 @@ Partial Public Class frmTemplate
             Case "txtカラーTo"
                 lblNM = lblカラーNmTo
                 intMaster = 13
-                dtbx = gdtbColor
-                intMasterSub = gudt項目Data(17).mintHome
+                dtbMaster = gdtbColor
+                intMasterSub = gudt項目Data(C_カラー).mintHome
                 If intMasterSub > 1300 Then
                     intMasterSub = intMasterSub Mod 100
                 Else
@@ -164,10 +164,10 @@ Partial Public Class frmTemplate
             Case "txtサイズFrom"
                 lblNM = lblサイズNmFrom
                 intMaster = 13
-                dtbx = gdtbSize
+                dtbMaster = gdtbSize
                 lblTo = lblサイズNmTo
                 txtTo = txtサイズTo
-                intMasterSub = gudt項目Data(18).mintHome
+                intMasterSub = gudt項目Data(C_サイズ).mintHome
                 If intMasterSub > 1300 Then
                     intMasterSub = intMasterSub Mod 100
                 Else
@@ -176,8 +176,8 @@ Partial Public Class frmTemplate
             Case "txtサイズTo"
                 lblNM = lblサイズNmTo
                 intMaster = 13
-                dtbx = gdtbSize
-                intMasterSub = gudt項目Data(18).mintHome
+                dtbMaster = gdtbSize
+                intMasterSub = gudt項目Data(C_サイズ).mintHome
                 If intMasterSub > 1300 Then
                     intMasterSub = intMasterSub Mod 100
                 Else
@@ -186,10 +186,10 @@ Partial Public Class frmTemplate
             Case "txt季節From"
                 lblNM = lbl季節NmFrom
                 intMaster = 13
-                dtbx = gdtbKisetu
+                dtbMaster = gdtbKisetu
                 lblTo = lbl季節NmTo
                 txtTo = txt季節To
-                intMasterSub = gudt項目Data(19).mintHome
+                intMasterSub = gudt項目Data(C_季節).mintHome
                 If intMasterSub > 1300 Then
                     intMasterSub = intMasterSub Mod 100
                 Else
@@ -198,8 +198,8 @@ Partial Public Class frmTemplate
             Case "txt季節To"
                 lblNM = lbl季節NmTo
                 intMaster = 13
-                dtbx = gdtbKisetu
-                intMasterSub = gudt項目Data(19).mintHome
+                dtbMaster = gdtbKisetu
+                intMasterSub = gudt項目Data(C_季節).mintHome
                 If intMasterSub > 1300 Then
                     intMasterSub = intMasterSub Mod 100
                 Else
@@ -210,11 +210,11 @@ Partial Public Class frmTemplate
         ' and lblNM stays Nothing for them, but they can still have their text copied into To.
         If intMaster > 0 Then
             ' A combo index is used as a row position in the master table, so the combo items must
-            ' be in the same order as dtbx rows. Index -1 (nothing selected) falls through to a
+            ' be in the same order as dtbMaster rows. Index -1 (nothing selected) falls through to a
             ' lookup by the typed code.
             If -1 < intCboSelIndex Then
-                objTxt.Text = dtbx.Rows(intCboSelIndex).Item("CD").ToString
-                lblNM.Text = dtbx.Rows(intCboSelIndex).Item("NM").ToString
+                objTxt.Text = dtbMaster.Rows(intCboSelIndex).Item("CD").ToString
+                lblNM.Text = dtbMaster.Rows(intCboSelIndex).Item("NM").ToString
             Else
                 If blnShowMasterGet = True Then
                     Dim lngCD As Long
@@ -226,10 +226,10 @@ Partial Public Class frmTemplate
                     Else
                         ' Val turns non-numeric or empty text into 0, so the lookup is then done
                         ' for code 0.
-                        lblNM.Text = fncGetNM_MyTable(dtbx, Val(objTxt.Text))
+                        lblNM.Text = fncGetNM_MyTable(dtbMaster, Val(objTxt.Text))
                     End If
                 Else
-                    lblNM.Text = fncGetNM_MyTable(dtbx, Val(objTxt.Text))
+                    lblNM.Text = fncGetNM_MyTable(dtbMaster, Val(objTxt.Text))
                 End If
             End If
             lblNM.Refresh()
@@ -440,52 +440,52 @@ Partial Public Class frmTemplate
                 ' the key action to the button being selected.
                 If rbn1_1.Checked = True Then
                     'フッダー処理呼び出し(F1キー押下処理指示)
-                    CntFP_cntFkey_Down(31)
+                    CntFP_cntFkey_Down(C_RBN1_1)
                 End If
             Case 2
                 rbn1_2.ForeColor = Color.Red
                 If rbn1_2.Checked = True Then
                     'フッダー処理呼び出し(F2キー押下処理指示)
-                    CntFP_cntFkey_Down(32)
+                    CntFP_cntFkey_Down(C_RBN1_2)
                 End If
             Case 3
                 rbn1_3.ForeColor = Color.Red
                 If rbn1_3.Checked = True Then
                     'フッダー処理呼び出し(F3キー押下処理指示)
-                    CntFP_cntFkey_Down(33)
+                    CntFP_cntFkey_Down(C_RBN1_3)
                 End If
             Case 4
                 rbn1_4.ForeColor = Color.Red
                 If rbn1_4.Checked = True Then
                     'フッダー処理呼び出し(F4キー押下処理指示)
-                    CntFP_cntFkey_Down(34)
+                    CntFP_cntFkey_Down(C_RBN1_4)
                 End If
             Case 5
                 rbn1_5.ForeColor = Color.Red
                 If rbn1_5.Checked = True Then
                     'フッダー処理呼び出し(F5キー押下処理指示)
-                    CntFP_cntFkey_Down(35)
+                    CntFP_cntFkey_Down(C_RBN1_5)
                 End If
             Case 6
 
                 rbn1_6.ForeColor = Color.Red
                 If rbn1_6.Checked = True Then
                     'フッダー処理呼び出し(F6キー押下処理指示)
-                    CntFP_cntFkey_Down(36)
+                    CntFP_cntFkey_Down(C_RBN1_6)
                 End If
             Case 7
 
                 rbn1_7.ForeColor = Color.Red
                 If rbn1_7.Checked = True Then
                     'フッダー処理呼び出し(F7キー押下処理指示)
-                    CntFP_cntFkey_Down(37)
+                    CntFP_cntFkey_Down(C_RBN1_7)
                 End If
             Case 8
 
                 rbn1_8.ForeColor = Color.Red
                 If rbn1_8.Checked = True Then
                     'フッダー処理呼び出し(F8キー押下処理指示)
-                    CntFP_cntFkey_Down(38)
+                    CntFP_cntFkey_Down(C_RBN1_8)
                 End If
         End Select
 
@@ -528,50 +528,50 @@ Partial Public Class frmTemplate
                 rbn2_1.ForeColor = Color.Red
                 If rbn2_1.Checked = True Then
                     'フッダー処理呼び出し(F1キー押下処理指示)
-                    CntFP_cntFkey_Down(41)
+                    CntFP_cntFkey_Down(C_RBN2_1)
                 End If
             Case 2
                 rbn2_2.ForeColor = Color.Red
                 If rbn2_2.Checked = True Then
                     'フッダー処理呼び出し(F2キー押下処理指示)
-                    CntFP_cntFkey_Down(42)
+                    CntFP_cntFkey_Down(C_RBN2_2)
                 End If
             Case 3
                 rbn2_3.ForeColor = Color.Red
                 If rbn2_3.Checked = True Then
                     'フッダー処理呼び出し(F3キー押下処理指示)
-                    CntFP_cntFkey_Down(43)
+                    CntFP_cntFkey_Down(C_RBN2_3)
                 End If
             Case 4
                 rbn2_4.ForeColor = Color.Red
                 If rbn2_4.Checked = True Then
                     'フッダー処理呼び出し(F4キー押下処理指示)
-                    CntFP_cntFkey_Down(44)
+                    CntFP_cntFkey_Down(C_RBN2_4)
                 End If
             Case 5
                 rbn2_5.ForeColor = Color.Red
                 If rbn2_5.Checked = True Then
                     'フッダー処理呼び出し(F5キー押下処理指示)
-                    CntFP_cntFkey_Down(45)
+                    CntFP_cntFkey_Down(C_RBN2_5)
                 End If
             Case 6
 
                 rbn2_6.ForeColor = Color.Red
                 If rbn2_6.Checked = True Then
                     'フッダー処理呼び出し(F6キー押下処理指示)
-                    CntFP_cntFkey_Down(46)
+                    CntFP_cntFkey_Down(C_RBN2_6)
                 End If
             Case 7
                 rbn2_7.ForeColor = Color.Red
                 If rbn2_7.Checked = True Then
                     'フッダー処理呼び出し(F7キー押下処理指示)
-                    CntFP_cntFkey_Down(47)
+                    CntFP_cntFkey_Down(C_RBN2_7)
                 End If
             Case 8
                 rbn2_8.ForeColor = Color.Red
                 If rbn2_8.Checked = True Then
                     'フッダー処理呼び出し(F8キー押下処理指示)
-                    CntFP_cntFkey_Down(48)
+                    CntFP_cntFkey_Down(C_RBN2_8)
                 End If
         End Select
 
@@ -606,13 +606,13 @@ Partial Public Class frmTemplate
                 rbn3_1.ForeColor = Color.Red
                 If rbn3_1.Checked = True Then
                     'フッダー処理呼び出し(F1キー押下処理指示)
-                    CntFP_cntFkey_Down(51)
+                    CntFP_cntFkey_Down(C_RBN3_1)
                 End If
             Case 2
                 rbn3_2.ForeColor = Color.Red
                 If rbn3_2.Checked = True Then
                     'フッダー処理呼び出し(F2キー押下処理指示)
-                    CntFP_cntFkey_Down(52)
+                    CntFP_cntFkey_Down(C_RBN3_2)
                 End If
             Case 3
                 rbn3_3.ForeColor = Color.Red
@@ -672,7 +672,7 @@ Partial Public Class frmTemplate
         cbo年月To.Visible = False
         ' A NoteFlag of 0 lets the name labels follow the layout. Any other value leaves their
         ' visibility as it was.
-        If gudt項目Data(2).mintNoteFlag = 0 Then
+        If gudt項目Data(C_年月).mintNoteFlag = 0 Then
             lbl年月NmFrom.Visible = False
             lbl年月NmTo.Visible = False
         End If
@@ -682,7 +682,7 @@ Partial Public Class frmTemplate
         lbl日付から.Visible = False
         txt日付To.Visible = False
         cbo日付To.Visible = False
-        If gudt項目Data(3).mintNoteFlag = 0 Then
+        If gudt項目Data(C_日付).mintNoteFlag = 0 Then
             lbl日付NmFrom.Visible = True
             lbl日付NmTo.Visible = False
         End If
@@ -710,7 +710,7 @@ Partial Public Class frmTemplate
         lbl年月から.Visible = True
         txt年月To.Visible = True
         cbo年月To.Visible = True
-        If gudt項目Data(2).mintNoteFlag = 0 Then
+        If gudt項目Data(C_年月).mintNoteFlag = 0 Then
             lbl年月NmFrom.Visible = True
             lbl年月NmTo.Visible = True
         End If
@@ -720,7 +720,7 @@ Partial Public Class frmTemplate
         lbl日付から.Visible = True
         txt日付To.Visible = True
         cbo日付To.Visible = True
-        If gudt項目Data(3).mintNoteFlag = 0 Then
+        If gudt項目Data(C_日付).mintNoteFlag = 0 Then
             lbl日付NmFrom.Visible = True
             lbl日付NmTo.Visible = True
         End If
@@ -736,7 +736,7 @@ Partial Public Class frmTemplate
         ' conversion works from the copied To value rather than the old one.
         Call subSYyyyMm_To_SDate()
         '「年月Ｔｏ」ﾌﾗｸﾞ　0:「年月From」と連動
-        If gudt項目Data(2).mintToTxtFlag = 0 Then
+        If gudt項目Data(C_年月).mintToTxtFlag = 0 Then
             txt年月To.Text = txt年月From.Text
         End If
         Call subEYyyyMm_To_EDate()

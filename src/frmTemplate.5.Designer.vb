@@ -43,7 +43,7 @@ Partial Class frmTemplate
         Me.lblメーカーから.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblメーカーから.Location = New System.Drawing.Point(324, 359)
         Me.lblメーカーから.Name = "lblメーカーから"
-        Me.lblメーカーから.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lblメーカーから.Size = New System.Drawing.Size(30, 28)
         Me.lblメーカーから.TabIndex = 575
         Me.lblメーカーから.Text = "～"
         Me.lblメーカーから.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -157,7 +157,7 @@ Partial Class frmTemplate
         Me.lbl仕入先NmTo.Location = New System.Drawing.Point(356, 324)
         Me.lbl仕入先NmTo.Name = "lbl仕入先NmTo"
         Me.lbl仕入先NmTo.Size = New System.Drawing.Size(202, 20)
-        Me.lbl仕入先NmTo.TabIndex = C_Left_E
+        Me.lbl仕入先NmTo.TabIndex = 570
         Me.lbl仕入先NmTo.Text = "　"
         Me.lbl仕入先NmTo.TextAlign = System.Drawing.ContentAlignment.BottomLeft
         Me.lbl仕入先NmTo.Visible = False
@@ -185,7 +185,7 @@ Partial Class frmTemplate
         Me.lbl仕入先から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl仕入先から.Location = New System.Drawing.Point(324, 311)
         Me.lbl仕入先から.Name = "lbl仕入先から"
-        Me.lbl仕入先から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl仕入先から.Size = New System.Drawing.Size(30, 28)
         Me.lbl仕入先から.TabIndex = 568
         Me.lbl仕入先から.Text = "～"
         Me.lbl仕入先から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -311,7 +311,7 @@ Partial Class frmTemplate
         Me.lbl日付から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl日付から.Location = New System.Drawing.Point(324, 116)
         Me.lbl日付から.Name = "lbl日付から"
-        Me.lbl日付から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl日付から.Size = New System.Drawing.Size(30, 28)
         Me.lbl日付から.TabIndex = 581
         Me.lbl日付から.Text = "～～"
         Me.lbl日付から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -429,7 +429,7 @@ Partial Class frmTemplate
         Me.lbl年月から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月から.Location = New System.Drawing.Point(924, 72)
         Me.lbl年月から.Name = "lbl年月から"
-        Me.lbl年月から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月から.TabIndex = 587
         Me.lbl年月から.Text = "～～"
         Me.lbl年月から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -793,7 +793,7 @@ Partial Class frmTemplate
         '
         'rbn2_5
         '
-        Me.rbn2_5.Location = New System.Drawing.Point(C_Left_A, 36)
+        Me.rbn2_5.Location = New System.Drawing.Point(152, 36)
         Me.rbn2_5.Name = "rbn2_5"
         Me.rbn2_5.Size = New System.Drawing.Size(136, 28)
         Me.rbn2_5.TabIndex = 5

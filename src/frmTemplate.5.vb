@@ -106,7 +106,7 @@ Partial Public Class frmTemplate
         For i As Integer = C_F終了 To C_F担当
             CntFP.mcntFPintF_FUNC(i) = Fkey(i)
         Next
-        CntFP.cntsubFP_Disp(5)
+        CntFP.cntsubFP_Disp(enmControlPanel.prgBar)
     End Sub
 
     ''' <summary>更新系 SQL の実行。返り値: 件数、エラー時 -1</summary>

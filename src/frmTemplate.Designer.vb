@@ -390,7 +390,7 @@ Private Sub InitializeComponent()
         Me.lbl年月日５から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日５から.Location = New System.Drawing.Point(924, 556)
         Me.lbl年月日５から.Name = "lbl年月日５から"
-        Me.lbl年月日５から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月日５から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月日５から.TabIndex = 724
         Me.lbl年月日５から.Text = "～～"
         Me.lbl年月日５から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -697,7 +697,7 @@ Private Sub InitializeComponent()
         Me.lbl年月日４から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日４から.Location = New System.Drawing.Point(924, 508)
         Me.lbl年月日４から.Name = "lbl年月日４から"
-        Me.lbl年月日４から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月日４から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月日４から.TabIndex = 703
         Me.lbl年月日４から.Text = "～～"
         Me.lbl年月日４から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -919,7 +919,7 @@ Private Sub InitializeComponent()
         Me.lbl年月日３から.Font = New System.Drawing.Font("ＭＳ ゴシック", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日３から.Location = New System.Drawing.Point(324, 660)
         Me.lbl年月日３から.Name = "lbl年月日３から"
-        Me.lbl年月日３から.Size = New System.Drawing.Size(C_レジT, 28)
+        Me.lbl年月日３から.Size = New System.Drawing.Size(30, 28)
         Me.lbl年月日３から.TabIndex = 694
         Me.lbl年月日３から.Text = "～～"
         Me.lbl年月日３から.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

@@ -94,14 +94,13 @@ Public Class DataTests
         Assert.Equal(2, dtb.Rows.Count)
         Assert.Equal({"10", "ペン", "丸山商事", "03-1111"}, {dtb.Rows(0)("SIIRE").ToString, dtb.Rows(0)("JAN_NM").ToString, dtb.Rows(0)("SIIRE_NM").ToString, dtb.Rows(0)("FAX").ToString})
         Dim row As DataRow = dtb.Rows(1)
-        Dim lngSDate As Integer = row.Item("S_DATE")
-        Assert.Equal(20240105, lngSDate)
+        Assert.Equal(20240105, CInt(row.Item("S_DATE")))
         Assert.Equal(20, CInt(row.Item("SIIRE")))
         Assert.Equal(7L, CLng(row.Item("JAN")))
         Assert.Equal(99.5D, CDec(row.Item("UKINS")))
         Assert.Equal({"文具", " ", "0"}, {row("JAN_NM").ToString, row("SIIRE_NM").ToString, row("FAX").ToString})
 
-        ' Ranges as MakeSQL adds them, with items shared across stores; then UpDateFaxFied's update.
+        ' Ranges as MakeSQL adds them, with items shared across stores; then UpDateFaxField's update.
         Dim strRange As String = C_MakeSQL.Replace("and A.DELDATE = 0 ", "and A.DELDATE = 0   and A.TENPO = 1 and A.S_DATE BETWEEN 20240101 and 20240131 and A.SIIRE BETWEEN 15 and 25") _
                                           .Replace("A.TENPO  = B.TENPO(+)", "0 = B.TENPO(+)")
         Assert.Equal(20, CInt(Query(objDB, strRange).Rows(0)("SIIRE")))

@@ -1,4 +1,4 @@
-''' <summary>Jobs 5–8: F12 ＦＡＸ送信, F5 プレビュー, F8 データ, F6 確認, through frmMT0204's key handler.</summary>
+''' <summary>F12 ＦＡＸ送信, F5 プレビュー, F8 データ, F6 確認, through frmMT0204's key handler.</summary>
 Public Class FaxTests
 
     ''' <summary>Today's FAX orders: supplier 100 with slips 1001 (two lines) and 1002, supplier 200 with slip 1003.</summary>
@@ -34,7 +34,7 @@ Public Class FaxTests
         Dim strFax As String = NewFolder()
         WithSendFolder(strFax, Sub()
             ProgramRun.Run(strDir, Sub(frm)
-                frm.CntFP_cntFkey_Down(12)
+                frm.CntFP_cntFkey_Down(enmTEMPLATE.F12_EXEC)
                 Dim lstResult As New List(Of String)
                 For Each item As ListViewItem In frm.ListView1.Items
                     lstResult.Add(item.Text & " " & item.SubItems(5).Text.Trim)
@@ -56,7 +56,7 @@ Public Class FaxTests
     <Fact>
     Public Sub F12_without_orders_shows_the_no_data_message_and_without_a_send_folder_sends_nothing()
         ProgramRun.Run(Shop.Create(), Sub(frm)
-            frm.CntFP_cntFkey_Down(12)
+            frm.CntFP_cntFkey_Down(enmTEMPLATE.F12_EXEC)
             Assert.Equal("該当データがありません。", frm.CntFP.mcntFPstrMsg)
         End Sub)
 
@@ -68,7 +68,7 @@ Public Class FaxTests
                                             strMsg = f.Text
                                             f.Close()
                                         End Sub)
-                frm.CntFP_cntFkey_Down(12)
+                frm.CntFP_cntFkey_Down(enmTEMPLATE.F12_EXEC)
                 Assert.Equal(0, frm.ListView1.Items.Count)
             End Sub)
         End Sub)
@@ -88,21 +88,21 @@ Public Class FaxTests
                                             intPages = CType(f, MT0204.frmView).Viewer1.Document.Pages.Count
                                             f.Close()
                                         End Sub)
-            frm.CntFP_cntFkey_Down(5)
+            frm.CntFP_cntFkey_Down(enmTEMPLATE.F5_PRINT)
             ProgramRun.OnOpen("frmDebug", Sub(f)
                                              intRows = CType(f, MT0204.frmDebug).DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow)
                                              f.Close()
                                          End Sub)
-            frm.CntFP_cntFkey_Down(8)
+            frm.CntFP_cntFkey_Down(enmTEMPLATE.F8_DELETE)
 
             ' One 納品日 (a definition whose bounds are alike), typed with slashes.
-            frm.gudt項目Data(20).mlngInitTo = frm.gudt項目Data(20).mlngInitFrom
+            frm.gudt項目Data(frmTemplate.C_年月日).mlngInitTo = frm.gudt項目Data(frmTemplate.C_年月日).mlngInitFrom
             frm.txt年月日From.Text = "2024/01/15"
             ProgramRun.OnOpen("frmDebug", Sub(f)
                                              intDayRows = gdtbTable.Rows.Count
                                              f.Close()
                                          End Sub)
-            frm.CntFP_cntFkey_Down(8)
+            frm.CntFP_cntFkey_Down(enmTEMPLATE.F8_DELETE)
         End Sub)
         Assert.Equal(3, intPages)
         Assert.Equal(4, intRows)
@@ -113,7 +113,7 @@ Public Class FaxTests
     <Fact>
     Public Sub F6_runs_the_confirmation_program_and_enables_the_screen_when_it_ends()
         ProgramRun.Run(Shop.Create(), Sub(frm)
-            frm.CntFP_cntFkey_Down(6)
+            frm.CntFP_cntFkey_Down(enmTEMPLATE.F6_EDIT)
             Assert.False(frm.Enabled)
             Using proc As Process = Process.Start(New ProcessStartInfo("xdotool", "search --sync --name StarFax windowclose") With {.UseShellExecute = False})
                 Assert.True(proc.WaitForExit(30000))

@@ -78,7 +78,7 @@ Public Class ProgramRun
                 item.Selected = (item.Text = lngCD.ToString)
             Next
         Next
-        CType(frm, frmMASTER_GET.mfrmMASTER_GET).AcceptButton.PerformClick()
+        frm.AcceptButton.PerformClick()
     End Sub
 End Class
 

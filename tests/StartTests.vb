@@ -1,4 +1,4 @@
-''' <summary>Jobs 1–4, 9 and 10: the start, the search ranges, the lookups, the calendar, F1 and F13.</summary>
+''' <summary>The start, the search ranges, the lookups, the calendar, F1 and F13.</summary>
 Public Class StartTests
 
     <Fact>
@@ -17,7 +17,7 @@ Public Class StartTests
             Assert.Equal(frm.C_NM_NG, frm.lbl店舗NmFrom.Text)
             ' Without /DEBUG: F1 F3 F6 F12 F13 only.
             Dim lstOn As New List(Of Integer)
-            For i As Integer = 1 To 13
+            For i As Integer = 1 To cntFkeyPanel.cntFkeyPanel.C_KEY_MAX
                 If frm.CntFP.mcntFPintF_FUNC(i) Then lstOn.Add(i)
             Next
             Assert.Equal(New Integer() {1, 3, 6, 12, 13}, lstOn.ToArray)
@@ -79,7 +79,7 @@ Public Class StartTests
             frm.rbn1_1.Checked = True
             frm.rbn1_2.Checked = True
             frm.rbn1_3.Checked = True
-            Assert.Equal({31, 32, 33}, lstKey)
+            Assert.Equal({frmTemplate.C_RBN1_1, frmTemplate.C_RBN1_2, frmTemplate.C_RBN1_3}, lstKey)
         End Sub)
     End Sub
 
@@ -111,7 +111,7 @@ Public Class StartTests
     Public Sub F13_changes_the_staff_in_the_header()
         ProgramRun.Run(Shop.Create(), Sub(frm)
             ProgramRun.OnOpen("mfrmMASTER_GET", Sub(f) ProgramRun.Choose(f, 2))
-            frm.CntFP.cntsubFP_KeyDown(13)
+            frm.CntFP.cntsubFP_KeyDown(frmTemplate.C_F担当)
             Assert.Equal("2", frm.CntHP.mcntHP_NAME(8))
             Assert.Equal("田中", frm.CntHP.mcntHP_NAME(9))
         End Sub)
