@@ -933,11 +933,11 @@ Private Sub InitializeComponent()
         Me.lbl年月日３NmTo.Font = New System.Drawing.Font("ＭＳ ゴシック", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lbl年月日３NmTo.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lbl年月日３NmTo.Location = New System.Drawing.Point(356, 668)
-        Me.InitializeComponentPart2()
-        Me.InitializeComponentPart3()
-        Me.InitializeComponentPart4()
-        Me.InitializeComponentPart5()
-        Me.InitializeComponentPart6()
+        Me.InitializeDateAndArticleRows()
+        Me.InitializeCodeRangeRows()
+        Me.InitializeStoreAndItemRows()
+        Me.InitializeSupplierAndMonthRows()
+        Me.InitializeOptionsAndPanels()
 
     End Sub
 

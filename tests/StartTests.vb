@@ -14,7 +14,7 @@ Public Class StartTests
             Next
             Assert.False(frm.txt部門From.Visible)
             Assert.Equal(Now.ToString("yyyy/MM/dd"), frm.txt日付From.Text)
-            Assert.Equal(frm.C_NM_NG, frm.lbl店舗NmFrom.Text)
+            Assert.Equal(frmTemplate.C_NM_NG, frm.lbl店舗NmFrom.Text)
             ' Without /DEBUG: F1 F3 F6 F12 F13 only.
             Dim lstOn As New List(Of Integer)
             For i As Integer = 1 To cntFkeyPanel.cntFkeyPanel.C_KEY_MAX

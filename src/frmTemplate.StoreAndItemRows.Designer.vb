@@ -2,7 +2,7 @@ Partial Class frmTemplate
     Inherits System.Windows.Forms.Form
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeStoreAndItemRows()
         Me.chk1_7.Size = New System.Drawing.Size(137, 25)
         Me.chk1_7.TabIndex = 7
         Me.chk1_7.Tag = "0"

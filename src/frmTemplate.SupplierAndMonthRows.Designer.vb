@@ -5,7 +5,7 @@ Partial Class frmTemplate
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart5()
+    Private Sub InitializeSupplierAndMonthRows()
         '
         'lblメーカーNmTo
         '

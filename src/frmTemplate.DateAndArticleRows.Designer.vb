@@ -6,7 +6,7 @@ Partial Class frmTemplate
     'コード エディターを使って変更しないでください。
 
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart2()
+    Private Sub InitializeDateAndArticleRows()
 
         '
         'lbl年月日３NmTo

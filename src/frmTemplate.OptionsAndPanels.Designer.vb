@@ -5,7 +5,7 @@ Partial Class frmTemplate
     'Windows フォーム デザイナを使用して変更できます。  
     'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart6()
+    Private Sub InitializeOptionsAndPanels()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmTemplate))
         Me.lblメーカーNote.ForeColor = System.Drawing.SystemColors.ControlText
         Me.lblメーカーNote.Location = New System.Drawing.Point(120, 384)

@@ -5,7 +5,7 @@ Partial Class frmTemplate
 
     '*****************************************************************************************************************************
 
-    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponentPart3()
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeCodeRangeRows()
         Me.txt品番From.NnsMaxValue = New Decimal(New Integer() {9999, 0, 0, 0})
         Me.txt品番From.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})
         Me.txt品番From.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.StringMode
